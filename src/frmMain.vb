@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 Imports System.IO
 Imports System.ComponentModel
 Imports System.Threading
-Imports Interop.ShazamMP3
+Imports ShazamMP3
 
 
 Partial Public Class frmMain
@@ -217,7 +217,7 @@ Partial Public Class frmMain
     Private frmOptions1 As frmOptions
     Private PlayAdBreak As Boolean
     Public PlaylistDuration As Integer
-    Private UpdateTrackbar As Boolean
+    Private UpdateTrackbar As Boolean = True
     ''' <summary>
     ''' An unassigned DateTime holds DateTime.MinValue. A test such as Now &gt;= nextAdBreakTime is
     ''' therefore true until this field is first set.
