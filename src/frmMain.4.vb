@@ -60,6 +60,8 @@ Partial Public Class frmMain
                     lblTitle.Text = LVImmediatePlaylist.Items(0).Text
                     lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
                     Label1.Text = "0:00"
+                    MediaPlayer1.URL = LVImmediatePlaylist.Items(0).SubItems(6).Text
+                    MediaPlayer1.Ctlcontrols.stop()
                     Label2.Text = CStr(CLng(MediaPlayer1.currentMedia.duration) \ 60) + ":" + CStr(CLng(MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
                 Else
                     MediaPlayer_Play()
@@ -182,6 +184,7 @@ Partial Public Class frmMain
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If Timer1.Enabled = True Then
+            If Banner IsNot Nothing Then lblAutoDJ.Left = Banner.GetPosition
 
             Try
                 ' UpdateTrackbar is False from MouseDown to MouseUp, so the timer does not move

@@ -596,6 +596,8 @@ Partial Public Class frmMain
                     lblTitle.Text = LVImmediatePlaylist.Items(0).Text
                     lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
                     Label1.Text = "0:00"
+                    MediaPlayer1.URL = LVImmediatePlaylist.Items(0).SubItems(6).Text
+                    MediaPlayer1.Ctlcontrols.stop()
                     Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr((MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
                     TrackBar1.Value = 0
 

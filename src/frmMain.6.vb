@@ -928,7 +928,7 @@ Partial Public Class frmMain
         ' don't allow breaks when autodj is running
         If Not AutoMode And LVImmediatePlaylist.Items.Count > 0 Then
             ' only insert new break if last track is not a break
-            If LVImmediatePlaylist.Items.Item(LVImmediatePlaylist.Items.Count - 1).Text <> "[Break]" Then
+            If LVImmediatePlaylist.Items.Item(Math.Max(0, LVImmediatePlaylist.Items.Count - 2)).Text <> "[Break]" Then
 
                 li = New ListViewItem("[Break]")
                 li.SubItems.Add("")
