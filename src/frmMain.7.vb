@@ -81,7 +81,7 @@ Partial Public Class frmMain
             If DragSource = "LVImmediatePlaylist" Then lvItem.Remove()
             'Highlight the track above "[Drop Track Here...]", so that a track dragged to "[Drop Track Here...]"
             'will be placed before it, not after
-            LVImmediatePlaylist.Items(LVImmediatePlaylist.SelectedItems(0).Index - 1).Selected = True
+            LVImmediatePlaylist.Items(liObject.Index - 1).Selected = True
             LVImmediatePlaylist.Refresh()
 
             'Go straight to playing the first item.  This is because there's no other way of playing it.
@@ -127,8 +127,7 @@ Partial Public Class frmMain
         Else
             liObject = CType(sender, System.Windows.Forms.ListView).GetItemAt(x, y)
         End If
-        ' DragDrop relies on this selection to find the row above the drop target, so the row
-        ' under the pointer must be the selected one while dragging.
+        ' The row under the pointer is selected while dragging, showing where the drop goes.
         LVImmediatePlaylist.Items(liObject.Index).Selected = True
         LVImmediatePlaylist.Select()
 

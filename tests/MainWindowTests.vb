@@ -70,19 +70,20 @@ Public Class MainWindowTests
                 Assert.Equal("A,B,C,", Queued(main))
                 Assert.Equal({"A", "By A", "A LP", "song", "", "0:01"}, queue.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(6).Select(Function(s) s.Text))
 
-                ' A drag from the main list onto B goes in above B; a drag of C onto A moves it.
+                ' A drag from the main list onto A goes in above A; a drag of C onto A moves it (each
+                ' dragged row selected, as the mouse press leaves it).
                 Dim dragTo = Sub(source As ListView, item As ListViewItem, target As Integer)
+                                 item.Selected = True
                                  Raise(source, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                                  Dim p = queue.PointToScreen(queue.Items(target).Bounds.Location + New Drawing.Size(3, 3))
                                  Dim args As New DragEventArgs(New DataObject(item), 0, p.X, p.Y, DragDropEffects.Copy, DragDropEffects.Copy)
                                  Raise(queue, "OnDragOver", args)
                                  Raise(queue, "OnDragDrop", args)
                              End Sub
-                dragTo(main.lvMainList, main.lvMainList.Items(3), 1)
-                Assert.Equal("A,D,B,C,", Queued(main))
-                dragTo(queue, queue.Items(3), 0)
-                Assert.Equal("C,A,D,B,", Queued(main))
-                Assert.Equal("C", main.lblTitle.Text)
+                dragTo(main.lvMainList, main.lvMainList.Items(3), 0)
+                Assert.Equal(("D,A,B,C,", "D"), (Queued(main), main.lblTitle.Text))
+                dragTo(queue, queue.Items(3), 1)
+                Assert.Equal(("D,C,A,B,", "D"), (Queued(main), main.lblTitle.Text))
             End Sub)
     End Sub
 
