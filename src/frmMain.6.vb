@@ -983,6 +983,12 @@ Partial Public Class frmMain
         If StringPosition = 0 Then Exit Sub 'if there is no text to find
 
         Do
+            If SearchIndex > lvMainList.Items.Count - 1 Then
+                MsgBox("Search word not found in " & lvMainList.Columns(SortColumn).Text.ToString, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+                SearchIndex = 0
+                btnSearch.Text = "Search"
+                Exit Sub
+            End If
             If lvMainList.Items(SearchIndex).SubItems(SortColumn).Text.Length > 0 Then
                 Dim ss As String = lvMainList.Items(SearchIndex).SubItems(SortColumn).Text
                 Dim OtherStringPosition As Integer
@@ -994,12 +1000,6 @@ Partial Public Class frmMain
                 Next
             End If
             SearchIndex = SearchIndex + 1
-            If SearchIndex > lvMainList.Items.Count - 1 Then
-                MsgBox("Search word not found in " & lvMainList.Columns(SortColumn).Text.ToString, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
-                SearchIndex = 0
-                btnSearch.Text = "Search"
-                Exit Sub
-            End If
         Loop Until SearchResult = 0
 
         ' Single selection so only the match is highlighted. Multi-select is restored only in

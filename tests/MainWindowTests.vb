@@ -46,9 +46,12 @@ Public Class MainWindowTests
                 main.btnSearch.PerformClick()
                 Assert.Equal("Bob", list.SelectedItems(0).SubItems(1).Text)
 
+                main.txtSearch.Text = "ci"
+                main.btnSearch.PerformClick()
+                Assert.Equal(("Cid", 0), (list.SelectedItems(0).SubItems(1).Text, Seen.Count))
                 main.txtSearch.Text = "zz"
                 main.btnSearch.PerformClick()
-                Assert.Contains("Search word not found in (Sorted by) ARTIST", Seen)
+                Assert.Equal({"Search word not found in (Sorted by) ARTIST"}, Seen)
                 Assert.Equal("Search", main.btnSearch.Text)
             End Sub)
     End Sub
