@@ -72,6 +72,7 @@ Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.Eve
 		Else
 			editAdminPW.Text = dsOptions.Tables(0).Rows(2).Item("value")
 		End If
+		AdminPW = editAdminPW.Text	' read back by the main window, also after Cancel
 		If editAdminPW.Text.Length = 0 Then
 			editAdminPW.Enabled = True
 		Else

@@ -17,10 +17,10 @@ Public Class DatabaseJobsTests
         Click(f, "OK")
     End Sub
 
-    ''' <summary>Answers the next dialog, an options window, with steps run after the answerer returns, so the
-    ''' steps' own dialogs are answered too.</summary>
-    Private Sub Later(ByVal steps As Action(Of frmOptions))
-        Answers.Enqueue(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(DirectCast(f, frmOptions)))))
+    ''' <summary>Answers the next dialog with steps run after the answerer returns, so the steps' own
+    ''' dialogs are answered too.</summary>
+    Private Sub Later(Of T As Form)(ByVal steps As Action(Of T))
+        Answers.Enqueue(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(DirectCast(f, T)))))
     End Sub
 
     Private Function Options() As List(Of String)
@@ -34,7 +34,7 @@ Public Class DatabaseJobsTests
                 Sql("radiomachine", "INSERT INTO Tracks (Name, FileName) VALUES ('x', '/x.mp3')")
                 Dim main = MainWindow()
                 Dim clearedOnCancel As String = Nothing
-                Later(Sub(o)
+                Later(Sub(o As frmOptions)
                                     o.chkAutoDJ.Checked = True
                                     o.chkToolTips.Checked = False
                                     o.editAdminPW.Focus()
@@ -59,7 +59,7 @@ Public Class DatabaseJobsTests
 
                 ' Reopened, it shows what was stored; removing the folder and OK stores that too.
                 Dim shown As String = Nothing
-                Later(Sub(o)
+                Later(Sub(o As frmOptions)
                                     shown = String.Join("|", o.chkAutoDJ.Checked, o.chkToolTips.Checked, o.editAdminPW.Text, o.lbFilePaths.Items(0))
                                     o.lbFilePaths.SelectedIndex = 0
                                     o.btnRemove.PerformClick()
@@ -71,6 +71,20 @@ Public Class DatabaseJobsTests
                 Assert.Equal("True|False|secret|" & folder, shown)
                 Assert.Equal({"autodj=on", "tooltips=off", "adminpw=secret"}, Options())
                 Assert.Contains("Would you like to rebuild the music database now?", Seen)
+            End Sub)
+    End Sub
+
+    ' The main window takes the admin password back from every Options window, which must hold
+    ' the stored one even when nothing was applied (it unlocks protected playlists, frmCheckPassword).
+    <Fact>
+    Public Sub AdminPasswordSurvivesOptionsCancelled()
+        Run(Sub()
+                Sql("radiomachine", "UPDATE options SET [value] = 'secret' WHERE [option] = 'adminpw'")
+                Sql("radiomachine", "INSERT INTO Tracks (Name, FileName) VALUES ('x', '/x.mp3')")
+                Dim main = MainWindow()
+                Later(Sub(o As frmOptions) o.btnCancel.PerformClick())
+                main.ShowOptionsToolStripMenuItem.PerformClick()
+                Assert.Equal("secret", GetType(frmMain).GetField("AdminPW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main))
             End Sub)
     End Sub
 
