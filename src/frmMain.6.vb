@@ -113,6 +113,7 @@ Partial Public Class frmMain
             If frmOptions1 Is Nothing Then
                 frmOptions1 = New frmOptions
                 frmOptions1.ShowDialog(Me)
+                AdminPW = frmOptions1.AdminPW
             End If
         End If
 

@@ -23,6 +23,10 @@ Public Class DatabaseJobsTests
         Answers.Enqueue(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(DirectCast(f, T)))))
     End Sub
 
+    Private Function AdminPW(ByVal main As frmMain) As Object
+        Return GetType(frmMain).GetField("AdminPW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
+    End Function
+
     Private Function Options() As List(Of String)
         Return Sql("radiomachine", "SELECT [option] || '=' || [value] FROM options ORDER BY autonumber").Cast(Of String).ToList
     End Function
@@ -74,17 +78,27 @@ Public Class DatabaseJobsTests
             End Sub)
     End Sub
 
-    ' The main window takes the admin password back from every Options window, which must hold
-    ' the stored one even when nothing was applied (it unlocks protected playlists, frmCheckPassword).
+    ' The main window takes the admin password back from every Options window (the menu's, which must hold
+    ' the stored one even after Cancel, and the one opening by itself); it unlocks protected playlists.
     <Fact>
-    Public Sub AdminPasswordSurvivesOptionsCancelled()
+    Public Sub AdminPasswordReachesMainWindowFromEveryOptionsWindow()
         Run(Sub()
                 Sql("radiomachine", "UPDATE options SET [value] = 'secret' WHERE [option] = 'adminpw'")
                 Sql("radiomachine", "INSERT INTO Tracks (Name, FileName) VALUES ('x', '/x.mp3')")
                 Dim main = MainWindow()
                 Later(Sub(o As frmOptions) o.btnCancel.PerformClick())
                 main.ShowOptionsToolStripMenuItem.PerformClick()
-                Assert.Equal("secret", GetType(frmMain).GetField("AdminPW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main))
+                Assert.Equal("secret", AdminPW(main))
+            End Sub)
+        ' A password set in the Options window that opens by itself on an empty library.
+        Run(Sub()
+                Later(Sub(o As frmOptions)
+                          o.editAdminPW.Text = "new"
+                          o.btnOK.PerformClick()
+                      End Sub)
+                Dim main = MainWindow()
+                Assert.True(WaitFor(Function() Seen.Contains("frmOptions") AndAlso Application.OpenForms.Count = 1))
+                Assert.Equal("new", AdminPW(main))
             End Sub)
     End Sub
 
