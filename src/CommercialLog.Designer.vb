@@ -102,7 +102,7 @@ Partial Class CommercialLog
         '
         'dtpMonth
         '
-        Me.dtpMonth.CustomFormat = "MMMMM"
+        Me.dtpMonth.CustomFormat = "MMMM"
         Me.dtpMonth.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpMonth.Location = New System.Drawing.Point(144, 32)
         Me.dtpMonth.Name = "dtpMonth"

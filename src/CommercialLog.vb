@@ -76,7 +76,9 @@ Public Class CommercialLog
         Try
             MyConn.Open()
             Adapter.Fill(MyData)
-            DataGrid1.DataSource = MyData
+            ' SetDataBinding keeps the table style's columns on a later search, which Mono's grid
+            ' drops when DataSource alone changes.
+            DataGrid1.SetDataBinding(MyData, "Table")
             ' "Table" is the name Fill gives the first result table and must match
             ' ts1.MappingName.
             DataGrid1.DataMember = "Table"

@@ -58,9 +58,10 @@ Public Class MusicLog
             ' setting up the datagrid that will contain the information from the database 
             oleConnection.Open()
             ' Fill names the first result table "Table", so DataMember and MappingName must match
-            ' that name.
+            ' that name. SetDataBinding keeps the table style's columns on a later search, which
+            ' Mono's grid drops when DataSource alone changes.
             myDataAdapter.Fill(myDataSet)
-            DataGrid1.DataSource = myDataSet
+            DataGrid1.SetDataBinding(myDataSet, "Table")
             DataGrid1.DataMember = "Table"
             If Not (TablesAlreadyAdded) Then
                 ' Column styles are added in display order: Title, Artist, Album, Time Played.

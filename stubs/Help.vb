@@ -1,0 +1,67 @@
+' Stand-in for Windows Forms' Help and HelpProvider (the .chm help). Mono 6.8's Help starts its
+' help viewer only for ShowHelp(Control, url) and ShowHelp(Control, url, keyword); with a
+' HelpNavigator, ShowHelpIndex and HelpProvider's F1 start nothing. Compiled into the program,
+' these classes replace Mono's (as stubs/OleDb.vb does) and start the program named by
+' MONO_HELP_VIEWER (default chmsee, as Mono) with the help file's path. Only the members the
+' program calls are here.
+Option Strict On
+
+Imports System.Collections.Generic
+Imports System.ComponentModel
+Imports System.Diagnostics
+
+Namespace Global.System.Windows.Forms
+
+    Public Class Help
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>
+        ''' Opens url in the viewer, read from MONO_HELP_VIEWER at each call. Viewers such as xchm
+        ''' open at the contents with the index beside it, so the navigator is not passed on.
+        ''' Backslashes become "/" because the viewer does not see MONO_IOMAP.
+        ''' </summary>
+        Public Shared Sub ShowHelp(parent As Control, url As String, navigator As HelpNavigator)
+            Dim viewer As String = Environment.GetEnvironmentVariable("MONO_HELP_VIEWER")
+            If String.IsNullOrEmpty(viewer) Then viewer = "chmsee"
+            Try
+                Process.Start(viewer, """" & url.Replace("\"c, "/"c) & """")
+            Catch ex As Win32Exception
+                MessageBox.Show("The help viewer could not load. Maybe you don't have " & viewer & " installed or haven't set MONO_HELP_VIEWER. The specific error message was: " & ex.Message)
+            End Try
+        End Sub
+
+        Public Shared Sub ShowHelpIndex(parent As Control, url As String)
+            ShowHelp(parent, url, HelpNavigator.Index)
+        End Sub
+    End Class
+
+    ''' <summary>F1 (HelpRequested) on a control given SetShowHelp True opens HelpNamespace.</summary>
+    Public Class HelpProvider
+        Inherits Component
+
+        Private ReadOnly _navigators As New Dictionary(Of Control, HelpNavigator)
+
+        Public Property HelpNamespace As String
+
+        Public Sub SetHelpNavigator(ctl As Control, navigator As HelpNavigator)
+            _navigators(ctl) = navigator
+        End Sub
+
+        Public Sub SetShowHelp(ctl As Control, value As Boolean)
+            RemoveHandler ctl.HelpRequested, AddressOf OnHelpRequested
+            If value Then AddHandler ctl.HelpRequested, AddressOf OnHelpRequested
+        End Sub
+
+        Private Sub OnHelpRequested(sender As Object, e As HelpEventArgs)
+            If String.IsNullOrEmpty(HelpNamespace) Then Return
+            Dim ctl As Control = DirectCast(sender, Control)
+            Dim navigator As HelpNavigator = HelpNavigator.TableOfContents
+            _navigators.TryGetValue(ctl, navigator)
+            Help.ShowHelp(ctl, HelpNamespace, navigator)
+            e.Handled = True
+        End Sub
+    End Class
+
+End Namespace
