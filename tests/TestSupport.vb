@@ -11,6 +11,12 @@ Public Module UI
     ''' <summary>Every dialog seen: a message box's text, or another dialog's type name.</summary>
     Public Seen As New List(Of String)
 
+    Sub New()
+        ' Mono 6.8 sometimes aborts at exit when it first meets ThreadAbortException while shutting
+        ' down its threads; meeting it here first avoids that.
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(ThreadAbortException).TypeHandle)
+    End Sub
+
     ''' <summary>Runs body on an STA thread with new databases; dialogs are answered while it runs.</summary>
     Public Sub Run(ByVal body As Action)
         Dim failure As Exception = Nothing
