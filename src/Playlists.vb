@@ -165,7 +165,7 @@ Public Class Playlists
                 frmMain1.TimePicker.Enabled = False
             Else
                 'display start time in the text field
-                frmMain1.TimePicker.Text = " " & MyStartTime.ToShortTimeString()
+                frmMain1.TimePicker.Value = MyStartTime
             End If
 
             If IsDBNull(dsPlaylists.Tables(0).Rows(i)("auto_play")) Then

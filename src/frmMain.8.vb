@@ -274,7 +274,7 @@ Partial Public Class frmMain
 
         intSeconds = intMins * 60 + intSecs
 
-        Me.lblTotalTime.Text = "Duration " & intSeconds \ 3600 & ":" & (intSeconds Mod 3600 \ 60).ToString.PadLeft(2, CChar("0")) & ":" & (intSeconds Mod 60 \ 1).ToString.PadLeft(2, CChar("0"))
+        Me.lblTotalTime.Text = "Duration " & intSeconds \ 3600 & ":" & ((intSeconds Mod 3600) \ 60).ToString.PadLeft(2, CChar("0")) & ":" & (intSeconds Mod 60 \ 1).ToString.PadLeft(2, CChar("0"))
         If i = 1 Then
             Me.lblTrackCount.Text = "1 Track"
         Else
