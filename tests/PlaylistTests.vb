@@ -16,6 +16,11 @@ Public Class PlaylistTests
         target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub
 
+    ' A click that opens another dialog runs after the answering timer's tick, which does not tick inside itself.
+    Private Sub ClickLater(ByVal f As Form, ByVal buttonText As String)
+        f.BeginInvoke(New Action(Sub() Click(f, buttonText)))
+    End Sub
+
     Private Sub SelectOnly(ByVal main As frmMain, ParamArray titles() As String)
         For Each item As ListViewItem In main.lvMainList.Items
             item.Selected = titles.Contains(item.Text)
@@ -24,6 +29,25 @@ Public Class PlaylistTests
 
     Private Function Titles(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(6).Text <> "[DropTarget]").Select(Function(i) i.Text).ToArray
+    End Function
+
+    ' A stored playlist with its tracks in this order.
+    Private Sub AddPlaylist(ByVal number As Integer, ByVal name As String, ByVal autoPlay As Boolean, ByVal start As Date, ByVal shuffle As Boolean, ByVal password As String, ParamArray files() As String)
+        Sql("radiomachine", "INSERT INTO playlists VALUES (?, ?, ?, ?, ?, ?, ?, ?)", number, name, name & " desc", autoPlay, start, 75 * files.Length, shuffle, password)
+        For Each f In files
+            Sql("radiomachine", "INSERT INTO tracks_playlists (Tracks, Playlists) VALUES (?, ?)", f, number)
+        Next
+    End Sub
+
+    ' A file known only to playlist 1 (tracks_1), not to the library.
+    Private Function PlaylistOnlyTrack() As String
+        Dim f = MakeMp3(Path.Combine(NewFolder("extra"), "Zed.mp3"), 1, "Zed")
+        Sql("radiomachine", "INSERT INTO tracks_1 (Name, Artist, Time, FileName, playlist) VALUES ('Zed', 'Z', 75, ?, 1)", f)
+        Return f
+    End Function
+
+    Private Function Stored(ByVal sqlText As String, ParamArray values() As Object) As String
+        Return String.Join(",", Sql("radiomachine", sqlText, values).Select(Function(v) CStr(v)))
     End Function
 
     <Fact>
@@ -55,6 +79,98 @@ Public Class PlaylistTests
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 Assert.Equal({"Rock"}, main.lbPlaylists.Items.Cast(Of String).ToArray)
                 Assert.Equal({"Cherry", "Apple", "Banana"}, Titles(main.lvCustomPlaylist))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DisplayCustomPlaylistThenAllMusic()
+        Run(Sub()
+                Dim files = Library()
+                Dim zed = PlaylistOnlyTrack()
+                AddPlaylist(1, "Mix", False, Now.AddDays(3), False, "", zed, files(0))
+                AddPlaylist(2, "Sorted", False, Now.AddDays(4), True, "", files(0), files(2), files(1))
+                Dim main = MainWindow()
+                Dim offered As String() = Nothing
+                Answers.Enqueue(Sub(f)
+                                    Dim list = AllControls(f).OfType(Of ListBox).First
+                                    offered = list.Items.Cast(Of String).ToArray
+                                    list.SelectedIndex = 1
+                                    Click(f, "Display Playlist")
+                                End Sub)
+                main.CustomPlaylistToolStripMenuItem.PerformClick()
+                Assert.Equal({"Mix", "Sorted"}, offered)
+                Assert.Equal("Custom Playlist: Sorted", main.lblPlaylistName.Text)
+                Assert.Equal({"Apple", "Banana", "Cherry"}, Titles(main.lvMainList))
+                main.AllMusicToolStripMenuItem.PerformClick()
+                Assert.Equal("All Music", main.lblPlaylistName.Text)
+                Assert.Equal(3, main.lvMainList.Items.Count)
+                Answers.Enqueue(Sub(f)
+                                    AllControls(f).OfType(Of ListBox).First.SelectedIndex = 0
+                                    Click(f, "Display Playlist")
+                                End Sub)
+                main.CustomPlaylistToolStripMenuItem.PerformClick()
+                Assert.Equal({"Zed", "Cherry"}, Titles(main.lvMainList))
+                ' Auto DJ plays from the shown playlist, in its order: Zed is in no library list.
+                main.btnAutoDJ.PerformClick()
+                Assert.Equal({"Zed", "Cherry"}, {main.lblTitle.Text}.Concat(Titles(main.LVImmediatePlaylist)).Where(Function(t) t <> "").Take(2).ToArray)
+                main.btnAutoDJ.PerformClick()
+                main.btnAllMusic.PerformClick()
+                Assert.Equal({"Apple", "Banana", "Cherry"}, Titles(main.lvMainList).OrderBy(Function(t) t).ToArray)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleTreeDisplaysAndEdits()
+        Run(Sub()
+                Dim files = Library()
+                Dim day1 = Today.AddDays(2).AddHours(20), day2 = Today.AddDays(3).AddHours(9)
+                AddPlaylist(1, "Late", True, day1, False, "", files(1), files(0))
+                AddPlaylist(2, "Early", True, day2, False, "", files(2))
+                AddPlaylist(3, "Manual", False, day1.AddHours(1), False, "", files(0))
+                Dim main = MainWindow()
+                Dim tree As String() = Nothing
+                Answers.Enqueue(Sub(f)
+                                    Dim view = AllControls(f).OfType(Of TreeView).First
+                                    tree = view.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & ">" & String.Join("|", n.Nodes.Cast(Of TreeNode).Select(Function(c) c.Text))).ToArray
+                                    view.SelectedNode = view.Nodes(0).Nodes(0)
+                                    ClickLater(f, "OK")
+                                End Sub)
+                Answer("Display Playlist")
+                main.PlaylistScheduleToolStripMenuItem.PerformClick()
+                Assert.Equal({day1.ToLongDateString & ">" & day1.ToShortTimeString & "   Late      Late desc", day2.ToLongDateString & ">" & day2.ToShortTimeString & "   Early      Early desc"}, tree)
+                Assert.Equal({"Apple", "Cherry"}, Titles(main.lvMainList))
+                Assert.Equal("Custom Playlist: Late", main.lblPlaylistName.Text)
+                Answers.Enqueue(Sub(f)
+                                    Dim view = AllControls(f).OfType(Of TreeView).First
+                                    view.SelectedNode = view.Nodes(1).Nodes(0)
+                                    ClickLater(f, "OK")
+                                End Sub)
+                Answer("Open Playlist For Editing")
+                main.PlaylistScheduleToolStripMenuItem.PerformClick()
+                Assert.True(main.lvCustomPlaylist.Visible)
+                Assert.Equal("Early", main.lbPlaylists.SelectedItem)
+                Assert.Equal({"Banana"}, Titles(main.lvCustomPlaylist))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledPlaylistStartsAndMovesAWeekOn()
+        Run(Sub()
+                Dim files = Library()
+                Dim zed = PlaylistOnlyTrack()
+                Dim past = Today.AddDays(-5).AddHours(7).AddMinutes(30)
+                Dim due = Now.AddSeconds(3)
+                AddPlaylist(1, "Due", True, due, False, "", zed, files(0), files(1), files(2))
+                AddPlaylist(2, "Old", True, past, True, "", files(0))
+                Dim main = MainWindow()
+                Assert.Equal(past.AddDays(7), CDate(Sql("radiomachine", "SELECT start_time FROM playlists WHERE playlist_number = 2")(0)))
+                main.btnAutoDJ.PerformClick()
+                Assert.True(WaitFor(Function() Now > due, 5000))
+                Raise(main, "timerAutoDJEvents_Elapsed", Nothing, Nothing)
+                Assert.Equal("Playlist: Due Playing Now", main.lblPlaylistName.Text)
+                Assert.Equal({"Zed", "Cherry", "Apple", "Banana"}, Titles(main.lvMainList))
+                Assert.Contains("Zed", {main.lblTitle.Text}.Concat(Titles(main.LVImmediatePlaylist)))
+                Assert.Equal(due.AddDays(7), CDate(Sql("radiomachine", "SELECT start_time FROM playlists WHERE playlist_number = 1")(0)))
             End Sub)
     End Sub
 
