@@ -375,7 +375,8 @@ Partial Public Class frmMain
         If PlaylistChanged Then
             'Append a new playlist or amend an existing one
             'If playlist start time is in the past, bring up warning and quit if cancelled
-            If Playlists1.ValidateStartTimes(CDate(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute)), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
+            ' A new playlist has no row yet, so no row is skipped in the clash check.
+            If Playlists1.ValidateStartTimes(CDate(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute)), chkAutoPlay.Checked, IIf(AddingPlaylistRow, -1, lbPlaylists_PreviousIndex)) = False Then
                 Exit Sub
             End If
             If AddingPlaylistRow Then

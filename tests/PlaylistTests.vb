@@ -21,6 +21,20 @@ Public Class PlaylistTests
         f.BeginInvoke(New Action(Sub() Click(f, buttonText)))
     End Sub
 
+    ' A drag over the playlist being edited, dropped on a row: the handlers run as a drag raises them.
+    Private Sub DragTo(ByVal main As frmMain, ByVal data As DataObject, ByVal row As Integer)
+        Dim bounds = main.lvCustomPlaylist.Items(row).Bounds
+        Dim p = main.lvCustomPlaylist.PointToScreen(New Drawing.Point(bounds.X + 2, bounds.Y + 2))
+        For Each handler In {"lvCustomPlaylist_DragEnter", "lvCustomPlaylist_DragOver", "lvCustomPlaylist_DragDrop"}
+            Raise(main, handler, main.lvCustomPlaylist, New DragEventArgs(data, 0, p.X, p.Y, DragDropEffects.Copy Or DragDropEffects.Link, DragDropEffects.Copy))
+        Next
+    End Sub
+
+    ' Files or folders dropped from a file manager onto the playlist being edited.
+    Private Sub DropFiles(ByVal main As frmMain, ParamArray paths() As String)
+        Raise(main, "lvCustomPlaylist_DragDrop", main.lvCustomPlaylist, New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+    End Sub
+
     Private Sub SelectOnly(ByVal main As frmMain, ParamArray titles() As String)
         For Each item As ListViewItem In main.lvMainList.Items
             item.Selected = titles.Contains(item.Text)
@@ -67,8 +81,7 @@ Public Class PlaylistTests
                 Assert.Equal("frmConfirmation", Seen.Last)
                 SelectOnly(main, "Cherry")
                 Raise(main.lvMainList, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-                Dim p = main.lvCustomPlaylist.PointToScreen(New Drawing.Point(main.lvCustomPlaylist.Items(0).Bounds.X + 2, main.lvCustomPlaylist.Items(0).Bounds.Y + 2))
-                Raise(main, "lvCustomPlaylist_DragDrop", main.lvCustomPlaylist, New DragEventArgs(New DataObject(main.lvMainList.SelectedItems(0)), 0, p.X, p.Y, DragDropEffects.Copy, DragDropEffects.Copy))
+                DragTo(main, New DataObject(main.lvMainList.SelectedItems(0)), 0)
                 Assert.Equal({"Cherry", "Apple", "Banana"}, Titles(main.lvCustomPlaylist))
                 Assert.Equal("3 Tracks", main.lblTrackCount.Text)
                 Assert.Equal("Duration 0:03:45", main.lblTotalTime.Text)
@@ -171,6 +184,163 @@ Public Class PlaylistTests
                 Assert.Equal({"Zed", "Cherry", "Apple", "Banana"}, Titles(main.lvMainList))
                 Assert.Contains("Zed", {main.lblTitle.Text}.Concat(Titles(main.LVImmediatePlaylist)))
                 Assert.Equal(due.AddDays(7), CDate(Sql("radiomachine", "SELECT start_time FROM playlists WHERE playlist_number = 1")(0)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DuplicatesAskSkipSkipAllOrStopAndTracksRemoveAndReorder()
+        Run(Sub()
+                Library()
+                Dim main = MainWindow()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                SelectOnly(main, "Apple", "Banana") : main.btnAddToPlaylist.PerformClick()
+                Answer("Skip") : Answer("Skip")
+                SelectOnly(main, "Apple", "Banana", "Cherry") : main.btnAddToPlaylist.PerformClick()
+                Assert.Equal(2, Seen.Count)
+                Assert.Equal({"Apple", "Banana", "Cherry"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
+                Answer("Skip All")
+                main.btnAddToPlaylist.PerformClick()
+                Assert.Equal(3, Seen.Count)
+                Assert.Equal("3 Tracks", main.lblTrackCount.Text)
+                ' Remove Cherry (Delete key), then a Stop on the first duplicate adds nothing, Cherry neither.
+                main.lvCustomPlaylist.SelectedItems.Clear()
+                main.lvCustomPlaylist.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Cherry").Selected = True
+                Raise(main.lvCustomPlaylist, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                Answer("Stop Adding")
+                SelectOnly(main, "Apple", "Banana", "Cherry") : main.btnAddToPlaylist.PerformClick()
+                Assert.Equal(4, Seen.Count)
+                Assert.Equal("2 Tracks", main.lblTrackCount.Text)
+                ' Reorder: drag the second track onto the first; then remove the new second by double-click.
+                Dim second = main.lvCustomPlaylist.Items(1)
+                Dim moved = second.Text
+                second.Selected = True
+                Raise(main.lvCustomPlaylist, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                DragTo(main, New DataObject(second), 0)
+                Assert.Equal(moved, Titles(main.lvCustomPlaylist)(0))
+                main.lvCustomPlaylist.SelectedItems.Clear()
+                main.lvCustomPlaylist.Items(1).Selected = True
+                Raise(main.lvCustomPlaylist, "OnDoubleClick", EventArgs.Empty)
+                Assert.Equal({moved}, Titles(main.lvCustomPlaylist))
+                Assert.Equal("1 Track", main.lblTrackCount.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFolderAndFileAreReadAndStoredInTracks1()
+        Run(Sub()
+                Dim folder = NewFolder("drop")
+                MakeMp3(Path.Combine(folder, "a.mp3"), 1, "Alpha")
+                MakeMp3(Path.Combine(folder, "sub", "b.mp3"), 2, "Beta")
+                File.WriteAllText(Path.Combine(folder, "notes.txt"), "x")
+                Dim lone = MakeMp3(Path.Combine(NewFolder("one"), "c.mp3"), 1, "Gamma")
+                Dim main = MainWindow()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                main.editPlaylistName.Text = "Dropped"
+                DropFiles(main, folder, lone)
+                Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
+                Assert.Equal("Duration 0:00:04", main.lblTotalTime.Text)
+                Assert.Equal("Alpha,Beta,Gamma", Stored("SELECT Name FROM tracks_1 WHERE playlist = 1 AND Artist = 'Artist' ORDER BY Name"))
+                Answer("Skip All")
+                DropFiles(main, folder)
+                Assert.Equal(3, Sql("radiomachine", "SELECT Name FROM tracks_1").Count)
+                main.btnFinished.PerformClick()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartTimeRefusedWhenClashingOrPast()
+        Run(Sub()
+                Dim files = Library()
+                Dim other = Today.AddDays(3).AddHours(21).AddMinutes(45)
+                AddPlaylist(1, "Other", True, other, False, "", files(0))
+                Dim main = MainWindow()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                main.btnNewPlaylist.PerformClick()
+                main.editPlaylistName.Text = "Clash"
+                main.chkAutoPlay.Checked = True
+                main.DatePicker.Value = other.AddDays(7)
+                main.TimePicker.Value = other
+                main.btnFinished.PerformClick()
+                Assert.StartsWith("The playlist start day and hour is the same as playlist: Other", Seen.Last)
+                Assert.True(main.btnFinished.Visible)
+                main.DatePicker.Value = Now
+                main.TimePicker.Value = Now.AddMinutes(-2)
+                main.btnFinished.PerformClick()
+                Assert.StartsWith("The playlist start time is in the past.", Seen.Last)
+                Assert.Equal(1, Sql("radiomachine", "SELECT * FROM playlists").Count)
+                main.TimePicker.Value = other.AddMinutes(1)
+                main.DatePicker.Value = other.AddDays(7)
+                main.btnFinished.PerformClick()
+                Assert.False(main.btnFinished.Visible)
+                Assert.Equal(other.AddDays(7).AddMinutes(1), CDate(Sql("radiomachine", "SELECT start_time FROM playlists WHERE playlist_name = 'Clash'")(0)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProtectedPlaylistAsksForItsOrTheAdminPassword()
+        Run(Sub()
+                Dim files = Library()
+                Sql("radiomachine", "UPDATE options SET value = 'admin' WHERE [option] = 'adminpw'")
+                Dim folder = NewFolder("own")
+                Dim own = MakeMp3(Path.Combine(folder, "own.mp3"), 1, "Own")
+                Dim main = MainWindow()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                main.editPlaylistName.Text = "Locked"
+                main.editPassword.Text = "pw"
+                AnswerTyping("pw", "OK")
+                Raise(main.editPassword, "OnLeave", EventArgs.Empty)
+                Assert.Equal("frmConfirmPassword", Seen.Last)
+                SelectOnly(main, "Apple") : main.btnAddToPlaylist.PerformClick()
+                DropFiles(main, own)
+                main.btnFinished.PerformClick()
+                Assert.Equal("pw", Stored("SELECT passwd FROM playlists"))
+                ' A wrong password, then Cancel: nothing saved.
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                main.editDescription.Text = "Changed"
+                Dim check As Form = Nothing
+                Answers.Enqueue(Sub(f)
+                                    check = f
+                                    AllControls(f).OfType(Of TextBox).First.Text = "wrong"
+                                    ClickLater(f, "OK")
+                                End Sub)
+                Answers.Enqueue(Sub(f)
+                                    Click(f, "OK")
+                                    ClickLater(check, "Cancel")
+                                End Sub)
+                main.btnFinished.PerformClick()
+                Assert.Contains("The Password is not correct.", Seen)
+                Assert.NotEqual("Changed", Stored("SELECT playlist_description FROM playlists"))
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                main.editDescription.Text = "Changed"
+                AnswerTyping("admin", "OK")
+                main.btnFinished.PerformClick()
+                Assert.Equal("Changed", Stored("SELECT playlist_description FROM playlists"))
+                ' Remove asks, then takes the playlist's own password; its rows go too.
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                Answer("Yes") : AnswerTyping("pw", "OK")
+                main.btnRemovePlaylist.PerformClick()
+                Assert.Equal("frmCheckPassword", Seen.Last)
+                Assert.Equal(0, Sql("radiomachine", "SELECT * FROM playlists").Count + Sql("radiomachine", "SELECT * FROM tracks_playlists").Count + Sql("radiomachine", "SELECT * FROM tracks_1").Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PickingAnotherPlaylistSavesTheChangedOne()
+        Run(Sub()
+                Dim files = Library()
+                AddPlaylist(1, "First", False, Now.AddDays(1), False, "", files(0), files(1))
+                AddPlaylist(2, "Second", False, Now.AddDays(2), False, "", files(2))
+                Dim main = MainWindow()
+                main.EditPlaylistsToolStripMenuItem.PerformClick()
+                Assert.Equal("First", main.lbPlaylists.SelectedItem)
+                main.editDescription.Text = "Edited"
+                SelectOnly(main, "Banana") : main.btnAddToPlaylist.PerformClick()
+                main.lbPlaylists.SelectedIndex = 1
+                Assert.Equal({"Banana"}, Titles(main.lvCustomPlaylist))
+                Assert.Equal("Edited", Stored("SELECT playlist_description FROM playlists WHERE playlist_number = 1"))
+                Assert.Equal(String.Join(",", files), Stored("SELECT Tracks FROM tracks_playlists WHERE Playlists = 1 AND Tracks <> '[DropTarget]' ORDER BY [index]"))
             End Sub)
     End Sub
 
