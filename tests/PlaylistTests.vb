@@ -6,12 +6,12 @@ Public Class PlaylistTests
         Dim folder = NewFolder("lib")
         Dim files = {"Cherry", "Apple", "Banana"}.Select(Function(t) MakeMp3(Path.Combine(folder, t & ".mp3"), 1, t)).ToArray
         For Each f In files
-            Sql("radiomachine", "INSERT INTO Tracks (Name, Artist, Album, Genre, RecordYear, Time, FileName) VALUES (?, 'A', 'X', 'Rock', '1999', 75, ?)", Path.GetFileNameWithoutExtension(f), f)
+            Sql("radiomachine", "INSERT INTO Tracks (Name, Artist, Time, FileName) VALUES (?, 'A', 75, ?)", Path.GetFileNameWithoutExtension(f), f)
         Next
         Return files
     End Function
 
-    ' Calls a method (a control's protected OnXxx or a private handler of the main window) as a user action would raise it.
+    ' Raises a control's protected OnXxx or a private handler of the main window, as a user action would.
     Private Sub Raise(ByVal target As Object, ByVal method As String, ParamArray args() As Object)
         target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub
@@ -21,18 +21,13 @@ Public Class PlaylistTests
         f.BeginInvoke(New Action(Sub() Click(f, buttonText)))
     End Sub
 
-    ' A drag over the playlist being edited, dropped on a row: the handlers run as a drag raises them.
+    ' A drag (tracks, or files from a file manager) over the playlist being edited, dropped on a row.
     Private Sub DragTo(ByVal main As frmMain, ByVal data As DataObject, ByVal row As Integer)
         Dim bounds = main.lvCustomPlaylist.Items(row).Bounds
         Dim p = main.lvCustomPlaylist.PointToScreen(New Drawing.Point(bounds.X + 2, bounds.Y + 2))
         For Each handler In {"lvCustomPlaylist_DragEnter", "lvCustomPlaylist_DragOver", "lvCustomPlaylist_DragDrop"}
             Raise(main, handler, main.lvCustomPlaylist, New DragEventArgs(data, 0, p.X, p.Y, DragDropEffects.Copy Or DragDropEffects.Link, DragDropEffects.Copy))
         Next
-    End Sub
-
-    ' Files or folders dropped from a file manager onto the playlist being edited.
-    Private Sub DropFiles(ByVal main As frmMain, ParamArray paths() As String)
-        Raise(main, "lvCustomPlaylist_DragDrop", main.lvCustomPlaylist, New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
     End Sub
 
     Private Sub SelectOnly(ByVal main As frmMain, ParamArray titles() As String)
@@ -43,6 +38,10 @@ Public Class PlaylistTests
 
     Private Function Titles(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(6).Text <> "[DropTarget]").Select(Function(i) i.Text).ToArray
+    End Function
+
+    Private Function Db(ByVal query As String) As String
+        Return String.Join(",", Sql("radiomachine", query))
     End Function
 
     ' A stored playlist with its tracks in this order.
@@ -60,10 +59,6 @@ Public Class PlaylistTests
         Return f
     End Function
 
-    Private Function Stored(ByVal sqlText As String, ParamArray values() As Object) As String
-        Return String.Join(",", Sql("radiomachine", sqlText, values).Select(Function(v) CStr(v)))
-    End Function
-
     <Fact>
     Public Sub EditNewPlaylistAddTracksFinishSaves()
         Run(Sub()
@@ -74,11 +69,12 @@ Public Class PlaylistTests
                 Assert.False(main.btnPlay.Visible)
                 main.editPlaylistName.Text = "Rock"
                 main.editDescription.Text = "Loud"
-                ' Add by button, double-click, Enter, context menu, then drag onto the first row.
+                ' Add by button and double-click; Enter and the context menu meet duplicates; drag onto the first row.
                 SelectOnly(main, "Apple") : main.btnAddToPlaylist.PerformClick()
                 SelectOnly(main, "Banana") : Raise(main.lvMainList, "OnDoubleClick", EventArgs.Empty)
                 SelectOnly(main, "Apple") : Raise(main.lvMainList, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                Assert.Equal("frmConfirmation", Seen.Last)
+                SelectOnly(main, "Banana") : main.ToolStripMenuItem2.PerformClick()
+                Assert.Equal({"frmConfirmation", "frmConfirmation"}, Seen)
                 SelectOnly(main, "Cherry")
                 Raise(main.lvMainList, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 DragTo(main, New DataObject(main.lvMainList.SelectedItems(0)), 0)
@@ -87,8 +83,8 @@ Public Class PlaylistTests
                 Assert.Equal("Duration 0:03:45", main.lblTotalTime.Text)
                 main.btnFinished.PerformClick()
                 Assert.True(main.btnPlay.Visible)
-                Assert.Equal(New Object() {"Rock"}, Sql("radiomachine", "SELECT playlist_name FROM playlists WHERE duration = 225 AND playlist_description = 'Loud'").ToArray)
-                Assert.Equal({files(0), files(1), files(2)}, Sql("radiomachine", "SELECT Tracks FROM tracks_playlists WHERE Playlists = 1 AND Tracks <> '[DropTarget]' ORDER BY [index]").Cast(Of String).ToArray)
+                Assert.Equal("Rock", Db("SELECT playlist_name FROM playlists WHERE duration = 225 AND playlist_description = 'Loud'"))
+                Assert.Equal(String.Join(",", files), Db("SELECT Tracks FROM tracks_playlists WHERE Playlists = 1 AND Tracks <> '[DropTarget]' ORDER BY [index]"))
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 Assert.Equal({"Rock"}, main.lbPlaylists.Items.Cast(Of String).ToArray)
                 Assert.Equal({"Cherry", "Apple", "Banana"}, Titles(main.lvCustomPlaylist))
@@ -142,23 +138,21 @@ Public Class PlaylistTests
                 AddPlaylist(3, "Manual", False, day1.AddHours(1), False, "", files(0))
                 Dim main = MainWindow()
                 Dim tree As String() = Nothing
-                Answers.Enqueue(Sub(f)
-                                    Dim view = AllControls(f).OfType(Of TreeView).First
-                                    tree = view.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & ">" & String.Join("|", n.Nodes.Cast(Of TreeNode).Select(Function(c) c.Text))).ToArray
-                                    view.SelectedNode = view.Nodes(0).Nodes(0)
-                                    ClickLater(f, "OK")
-                                End Sub)
-                Answer("Display Playlist")
+                Dim pick = Sub(day As Integer, choice As String)
+                               Answers.Enqueue(Sub(f)
+                                                   Dim view = AllControls(f).OfType(Of TreeView).First
+                                                   tree = view.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & ">" & String.Join("|", n.Nodes.Cast(Of TreeNode).Select(Function(c) c.Text))).ToArray
+                                                   view.SelectedNode = view.Nodes(day).Nodes(0)
+                                                   ClickLater(f, "OK")
+                                               End Sub)
+                               Answer(choice)
+                           End Sub
+                pick(0, "Display Playlist")
                 main.PlaylistScheduleToolStripMenuItem.PerformClick()
                 Assert.Equal({day1.ToLongDateString & ">" & day1.ToShortTimeString & "   Late      Late desc", day2.ToLongDateString & ">" & day2.ToShortTimeString & "   Early      Early desc"}, tree)
                 Assert.Equal({"Apple", "Cherry"}, Titles(main.lvMainList))
                 Assert.Equal("Custom Playlist: Late", main.lblPlaylistName.Text)
-                Answers.Enqueue(Sub(f)
-                                    Dim view = AllControls(f).OfType(Of TreeView).First
-                                    view.SelectedNode = view.Nodes(1).Nodes(0)
-                                    ClickLater(f, "OK")
-                                End Sub)
-                Answer("Open Playlist For Editing")
+                pick(1, "Open Playlist For Editing")
                 main.PlaylistScheduleToolStripMenuItem.PerformClick()
                 Assert.True(main.lvCustomPlaylist.Visible)
                 Assert.Equal("Early", main.lbPlaylists.SelectedItem)
@@ -236,13 +230,13 @@ Public Class PlaylistTests
                 Dim main = MainWindow()
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 main.editPlaylistName.Text = "Dropped"
-                DropFiles(main, folder, lone)
+                DragTo(main, New DataObject(DataFormats.FileDrop, {folder, lone}), 0)
                 Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
                 Assert.Equal("Duration 0:00:04", main.lblTotalTime.Text)
-                Assert.Equal("Alpha,Beta,Gamma", Stored("SELECT Name FROM tracks_1 WHERE playlist = 1 AND Artist = 'Artist' ORDER BY Name"))
+                Assert.Equal("Alpha,Beta,Gamma", Db("SELECT Name FROM tracks_1 WHERE playlist = 1 AND Artist = 'Artist' ORDER BY Name"))
                 Answer("Skip All")
-                DropFiles(main, folder)
-                Assert.Equal(3, Sql("radiomachine", "SELECT Name FROM tracks_1").Count)
+                DragTo(main, New DataObject(DataFormats.FileDrop, {folder}), 0)
+                Assert.Equal("3", Db("SELECT COUNT(*) FROM tracks_1"))
                 main.btnFinished.PerformClick()
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
@@ -269,7 +263,7 @@ Public Class PlaylistTests
                 main.TimePicker.Value = Now.AddMinutes(-2)
                 main.btnFinished.PerformClick()
                 Assert.StartsWith("The playlist start time is in the past.", Seen.Last)
-                Assert.Equal(1, Sql("radiomachine", "SELECT * FROM playlists").Count)
+                Assert.Equal("1", Db("SELECT COUNT(*) FROM playlists"))
                 main.TimePicker.Value = other.AddMinutes(1)
                 main.DatePicker.Value = other.AddDays(7)
                 main.btnFinished.PerformClick()
@@ -283,8 +277,7 @@ Public Class PlaylistTests
         Run(Sub()
                 Dim files = Library()
                 Sql("radiomachine", "UPDATE options SET value = 'admin' WHERE [option] = 'adminpw'")
-                Dim folder = NewFolder("own")
-                Dim own = MakeMp3(Path.Combine(folder, "own.mp3"), 1, "Own")
+                Dim own = MakeMp3(Path.Combine(NewFolder("own"), "own.mp3"), 1, "Own")
                 Dim main = MainWindow()
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 main.editPlaylistName.Text = "Locked"
@@ -293,9 +286,9 @@ Public Class PlaylistTests
                 Raise(main.editPassword, "OnLeave", EventArgs.Empty)
                 Assert.Equal("frmConfirmPassword", Seen.Last)
                 SelectOnly(main, "Apple") : main.btnAddToPlaylist.PerformClick()
-                DropFiles(main, own)
+                DragTo(main, New DataObject(DataFormats.FileDrop, {own}), 0)
                 main.btnFinished.PerformClick()
-                Assert.Equal("pw", Stored("SELECT passwd FROM playlists"))
+                Assert.Equal("pw", Db("SELECT passwd FROM playlists"))
                 ' A wrong password, then Cancel: nothing saved.
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 main.editDescription.Text = "Changed"
@@ -311,18 +304,18 @@ Public Class PlaylistTests
                                 End Sub)
                 main.btnFinished.PerformClick()
                 Assert.Contains("The Password is not correct.", Seen)
-                Assert.NotEqual("Changed", Stored("SELECT playlist_description FROM playlists"))
+                Assert.NotEqual("Changed", Db("SELECT playlist_description FROM playlists"))
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 main.editDescription.Text = "Changed"
                 AnswerTyping("admin", "OK")
                 main.btnFinished.PerformClick()
-                Assert.Equal("Changed", Stored("SELECT playlist_description FROM playlists"))
+                Assert.Equal("Changed", Db("SELECT playlist_description FROM playlists"))
                 ' Remove asks, then takes the playlist's own password; its rows go too.
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 Answer("Yes") : AnswerTyping("pw", "OK")
                 main.btnRemovePlaylist.PerformClick()
                 Assert.Equal("frmCheckPassword", Seen.Last)
-                Assert.Equal(0, Sql("radiomachine", "SELECT * FROM playlists").Count + Sql("radiomachine", "SELECT * FROM tracks_playlists").Count + Sql("radiomachine", "SELECT * FROM tracks_1").Count)
+                Assert.Equal("0", Db("SELECT (SELECT COUNT(*) FROM playlists) + (SELECT COUNT(*) FROM tracks_playlists) + (SELECT COUNT(*) FROM tracks_1)"))
             End Sub)
     End Sub
 
@@ -339,8 +332,8 @@ Public Class PlaylistTests
                 SelectOnly(main, "Banana") : main.btnAddToPlaylist.PerformClick()
                 main.lbPlaylists.SelectedIndex = 1
                 Assert.Equal({"Banana"}, Titles(main.lvCustomPlaylist))
-                Assert.Equal("Edited", Stored("SELECT playlist_description FROM playlists WHERE playlist_number = 1"))
-                Assert.Equal(String.Join(",", files), Stored("SELECT Tracks FROM tracks_playlists WHERE Playlists = 1 AND Tracks <> '[DropTarget]' ORDER BY [index]"))
+                Assert.Equal("Edited", Db("SELECT playlist_description FROM playlists WHERE playlist_number = 1"))
+                Assert.Equal(String.Join(",", files), Db("SELECT Tracks FROM tracks_playlists WHERE Playlists = 1 AND Tracks <> '[DropTarget]' ORDER BY [index]"))
             End Sub)
     End Sub
 
