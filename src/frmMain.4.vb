@@ -112,7 +112,7 @@ Partial Public Class frmMain
             Timer1.Enabled = True
             ' The counter resets once play() returns without an exception; errors found in the
             ' queue below still count toward it.
-            Retries = 0
+            If MediaPlayer1.[Error].errorCount = 0 Then Retries = 0
         Catch ex As Exception
 
             ErrorHandler()
@@ -120,7 +120,7 @@ Partial Public Class frmMain
 
         'Check for errors
         If MediaPlayer1.[Error].errorCount > 0 Then
-            ErrorHandler()
+            ErrorHandler(False) ' the failing item is already off the queue
         End If
         ' The queue is cleared so these errors are not seen again on the next call.
         MediaPlayer1.[Error].clearErrorQueue()
@@ -131,9 +131,9 @@ Partial Public Class frmMain
     ''' In Auto DJ mode the failing item is dropped and play moves on; otherwise the user is only
     ''' told.
     ''' </summary>
-    Private Sub ErrorHandler()
+    Private Sub ErrorHandler(Optional ByVal FailedItemQueued As Boolean = True)
         If AutoMode Then
-            LVImmediatePlaylist.Items(0).Remove() ' Remove Problem and try again
+            If FailedItemQueued Then LVImmediatePlaylist.Items(0).Remove() ' Remove Problem and try again
 
             'Test for repeated failures
             Retries += 1

@@ -422,7 +422,8 @@ Partial Public Class frmMain
 
         ' System.Timers.Timer can raise Elapsed again while StartNextPlaylist is still running.
         ' The flag stops a second start of the same playlist.
-        If Me.NextPlaylist.StartTime <= Now AndAlso Not PlaylistStarting Then
+        ' Only the playlist NextPlaylist looks for (auto play, with a duration) is started.
+        If Me.NextPlaylist.AutoPlay AndAlso Me.NextPlaylist.Duration > 0 AndAlso Me.NextPlaylist.StartTime <= Now AndAlso Not PlaylistStarting Then
             PlaylistStarting = True
             StartNextPlaylist()
             PlaylistStarting = False
