@@ -86,13 +86,70 @@ Public Class AutoDJTests
     End Sub
 
     <Fact>
-    Public Sub TwentyFailuresInARowOnAllMusicOfferRebuildOrStop()
+    Public Sub AdBreakComesDueOnTheGridAndPlaysIdCommercialTrailer()
         Run(Sub()
-                AddTracks(0, 25)
+                AddTracks(6)
+                Dim folder = NewFolder("ads")
+                For Each row In {({"Id", "Station_ID", ""}), ({"Spot", "Commercial", "Acme"}), ({"Promo", "Trailer", ""})}
+                    Sql("radiomachine", "INSERT INTO Productions (Name, Type, Advertiser, FileName) VALUES (?, ?, ?, ?)", row(0), row(1), row(2), MakeMp3(Path.Combine(folder, row(0) & ".mp3"), 1, row(0)))
+                Next
                 Dim main = MainWindow()
-                Answer("Cancel")
                 main.btnAutoDJ.PerformClick()
-                Assert.True(WaitFor(Function() Seen.Any(Function(s) s.StartsWith("Auto DJ timed out after 20 retries")), 15000), String.Join("|", Seen))
+                Dim due = GetType(frmMain).GetField("nextAdBreakTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.InRange(CDate(due.GetValue(main)), Now.AddMinutes(29.9), Now.AddMinutes(30)) ' one advertiser: two breaks an hour
+                ' The break time passes and the events timer ticks.
+                Dim passed = Now.AddSeconds(-1)
+                due.SetValue(main, passed)
+                GetType(frmMain).GetMethod("timerAutoDJEvents_Elapsed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {Nothing, Nothing})
+                Assert.Equal(passed.AddMinutes(30), CDate(due.GetValue(main)))
+                Assert.True(WaitFor(Function() Sql("radiomachineLog", "SELECT COUNT(*) FROM Tracks_played WHERE type = 'Trailer'")(0).Equals(1L), 15000))
+                Assert.Equal({"Station_ID", "Commercial", "Trailer"}, Sql("radiomachineLog", "SELECT type FROM Tracks_played WHERE type <> 'song'"))
+                Assert.True(main.AutoMode)
+            End Sub)
+    End Sub
+
+    ' Playlist 1 of these Tracks rows, shown through Playlists > Display Playlist > Custom Playlist.
+    Private Sub DisplayPlaylist(ByVal main As frmMain, ByVal names As String)
+        Sql("radiomachine", "INSERT INTO playlists (playlist_number, playlist_name, auto_play, start_time, duration, shuffle) VALUES (1, 'Short', 0, '2020-01-06 10:00:00', 0, 0)")
+        Sql("radiomachine", "INSERT INTO tracks_playlists (Tracks, Playlists) SELECT FileName, 1 FROM Tracks WHERE Name LIKE ?", names)
+        Answers.Enqueue(Sub(f)
+                            CType(f, frmDisplayPlaylists).lbPlaylists.SelectedIndex = 0
+                            Click(f, "Display Playlist")
+                        End Sub)
+        main.CustomPlaylistToolStripMenuItem.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub PlayedThroughPlaylistReturnsToAllMusic()
+        Run(Sub()
+                AddTracks(6)
+                Dim main = MainWindow()
+                DisplayPlaylist(main, "Good1")
+                Assert.Equal("Custom Playlist: Short", main.lblPlaylistName.Text)
+                Assert.Equal(1, main.lvMainList.Items.Count)
+                main.btnAutoDJ.PerformClick()
+                Assert.True(WaitFor(Function() main.lblPlaylistName.Text = "All Music", 8000))
+                Assert.Equal(6, main.lvMainList.Items.Count)
+                Assert.True(main.AutoMode)
+                Assert.True(WaitFor(Function() main.lblTitle.Text = "Good1", 8000))
+                Assert.True(WaitFor(Function() main.lblTitle.Text <> "Good1" AndAlso main.Label3.Text = "Playing", 4000))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TwentyFailuresInARowSwitchToAllMusicThenOfferRebuildOrStop()
+        Run(Sub()
+                AddTracks(0, 30)
+                Dim main = MainWindow()
+                DisplayPlaylist(main, "Bad%")
+                main.btnAutoDJ.PerformClick()
+                Dim sawAllMusic As Boolean
+                Answers.Enqueue(Sub(f)
+                                    sawAllMusic = main.lblPlaylistName.Text = "All Music" AndAlso main.AutoMode
+                                    Click(f, "Cancel")
+                                End Sub)
+                Assert.True(WaitFor(Function() Seen.Any(Function(t) t.StartsWith("Auto DJ timed out after 20 retries")), 20000))
+                Assert.True(sawAllMusic)
                 Assert.True(WaitFor(Function() Not main.AutoMode))
                 Assert.Equal("Start Auto DJ", main.btnAutoDJ.Text)
             End Sub)
