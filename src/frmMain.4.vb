@@ -112,8 +112,8 @@ Partial Public Class frmMain
             Banner = New Banner(CType(Me.Width, Short), CType(lblAutoDJ.Width, Short))
 
             Timer1.Enabled = True
-            ' The counter resets once play() returns without an exception; errors found in the
-            ' queue below still count toward it.
+            ' The counter resets once play() returns without an exception and without an error in
+            ' the queue; an error found there counts toward it below.
             If MediaPlayer1.[Error].errorCount = 0 Then Retries = 0
         Catch ex As Exception
 
