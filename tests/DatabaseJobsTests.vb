@@ -17,12 +17,6 @@ Public Class DatabaseJobsTests
         Click(f, "OK")
     End Sub
 
-    ''' <summary>Answers the next dialog with steps run after the answerer returns, so the steps' own
-    ''' dialogs are answered too.</summary>
-    Private Sub Later(Of T As Form)(ByVal steps As Action(Of T))
-        Answers.Enqueue(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(DirectCast(f, T)))))
-    End Sub
-
     Private Function AdminPW(ByVal main As frmMain) As Object
         Return GetType(frmMain).GetField("AdminPW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
     End Function
@@ -38,7 +32,7 @@ Public Class DatabaseJobsTests
                 Sql("radiomachine", "INSERT INTO Tracks (Name, FileName) VALUES ('x', '/x.mp3')")
                 Dim main = MainWindow()
                 Dim clearedOnCancel As String = Nothing
-                Later(Sub(o As frmOptions)
+                AnswerWith(Sub(o As frmOptions)
                                     o.chkAutoDJ.Checked = True
                                     o.chkToolTips.Checked = False
                                     o.editAdminPW.Focus()
@@ -63,7 +57,7 @@ Public Class DatabaseJobsTests
 
                 ' Reopened, it shows what was stored; removing the folder and OK stores that too.
                 Dim shown As String = Nothing
-                Later(Sub(o As frmOptions)
+                AnswerWith(Sub(o As frmOptions)
                                     shown = String.Join("|", o.chkAutoDJ.Checked, o.chkToolTips.Checked, o.editAdminPW.Text, o.lbFilePaths.Items(0))
                                     o.lbFilePaths.SelectedIndex = 0
                                     o.btnRemove.PerformClick()
@@ -86,13 +80,13 @@ Public Class DatabaseJobsTests
                 Sql("radiomachine", "UPDATE options SET [value] = 'secret' WHERE [option] = 'adminpw'")
                 Sql("radiomachine", "INSERT INTO Tracks (Name, FileName) VALUES ('x', '/x.mp3')")
                 Dim main = MainWindow()
-                Later(Sub(o As frmOptions) o.btnCancel.PerformClick())
+                AnswerWith(Sub(o As frmOptions) o.btnCancel.PerformClick())
                 main.ShowOptionsToolStripMenuItem.PerformClick()
                 Assert.Equal("secret", AdminPW(main))
             End Sub)
         ' A password set in the Options window that opens by itself on an empty library.
         Run(Sub()
-                Later(Sub(o As frmOptions)
+                AnswerWith(Sub(o As frmOptions)
                           o.editAdminPW.Text = "new"
                           o.btnOK.PerformClick()
                       End Sub)

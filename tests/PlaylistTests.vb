@@ -16,11 +16,6 @@ Public Class PlaylistTests
         target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub
 
-    ' A click that opens another dialog runs after the answering timer's tick, which does not tick inside itself.
-    Private Sub ClickLater(ByVal f As Form, ByVal buttonText As String)
-        f.BeginInvoke(New Action(Sub() Click(f, buttonText)))
-    End Sub
-
     ' A drag (tracks, or files from a file manager) over the playlist being edited, dropped on a row.
     Private Sub DragTo(ByVal main As frmMain, ByVal data As DataObject, ByVal row As Integer)
         Dim bounds = main.lvCustomPlaylist.Items(row).Bounds
@@ -143,7 +138,7 @@ Public Class PlaylistTests
                                                    Dim view = AllControls(f).OfType(Of TreeView).First
                                                    tree = view.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & ">" & String.Join("|", n.Nodes.Cast(Of TreeNode).Select(Function(c) c.Text))).ToArray
                                                    view.SelectedNode = view.Nodes(day).Nodes(0)
-                                                   ClickLater(f, "OK")
+                                                   Click(f, "OK")
                                                End Sub)
                                Answer(choice)
                            End Sub
@@ -296,11 +291,11 @@ Public Class PlaylistTests
                 Answers.Enqueue(Sub(f)
                                     check = f
                                     AllControls(f).OfType(Of TextBox).First.Text = "wrong"
-                                    ClickLater(f, "OK")
+                                    Click(f, "OK")
                                 End Sub)
                 Answers.Enqueue(Sub(f)
                                     Click(f, "OK")
-                                    ClickLater(check, "Cancel")
+                                    Click(check, "Cancel")
                                 End Sub)
                 main.btnFinished.PerformClick()
                 Assert.Contains("The Password is not correct.", Seen)

@@ -1,21 +1,6 @@
 ' J8 Productions editor: File > Productions behind the admin password.
 Public Class ProductionsTests
 
-    Private Failure As Exception
-
-    ' Answers the next dialog by running drive on it from its own message loop (so that the
-    ' dialogs drive opens are answered in turn); a failure is kept for the test to throw.
-    Private Sub Drive(Of T As Form)(ByVal drive As Action(Of T))
-        Answers.Enqueue(Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
-                                                                    Try
-                                                                        drive(DirectCast(f, T))
-                                                                    Catch ex As Exception
-                                                                        Failure = ex
-                                                                        f.Close()
-                                                                    End Try
-                                                                End Sub)))
-    End Sub
-
     Private Function Rows(ByVal column As String) As IEnumerable(Of String)
         Return Sql("radiomachine", "SELECT [" & column & "] FROM Productions ORDER BY [Name]").Select(Function(v) CStr(v))
     End Function
@@ -34,7 +19,7 @@ Public Class ProductionsTests
                 Assert.Equal({"frmProductionPassword"}, Seen)
 
                 Dim stayedOpen As Boolean
-                Drive(Of frmProductionPassword)(Sub(f)
+                AnswerWith(Of frmProductionPassword)(Sub(f)
                                                     f.editPassword.Text = "wrong"
                                                     f.btnOK.PerformClick()
                                                     stayedOpen = f.Visible
@@ -42,7 +27,7 @@ Public Class ProductionsTests
                                                     f.btnOK.PerformClick()
                                                 End Sub)
                 Answer("OK")
-                Drive(Of Productions)(Sub(p)
+                AnswerWith(Of Productions)(Sub(p)
                                           Assert.Equal({"A1", "A2", "B1", "Morning ID", "Old Trailer"}, p.lvProductions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                                           Assert.Equal({"Acme", "Bolt"}, p.cboAdvertiser.Items.Cast(Of String).OrderBy(Function(a) a))
                                           p.lvProductions.Items(3).Selected = True
@@ -62,7 +47,6 @@ Public Class ProductionsTests
                                           p.btnClose.PerformClick()
                                       End Sub)
                 main.ProductionsToolStripMenuItem.PerformClick()
-                If Failure IsNot Nothing Then Throw Failure
                 Assert.True(stayedOpen)
                 Assert.Equal({"frmProductionPassword", "frmProductionPassword", "The Passwords do not match.", "Productions"}, Seen)
                 Assert.Equal({"A1", "A2", "B1", "Dawn ID", "Noon ID"}, Rows("Name"))

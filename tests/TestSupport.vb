@@ -10,6 +10,7 @@ Public Module UI
     Public Answers As New Queue(Of Action(Of Form))
     ''' <summary>Every dialog seen: a message box's text, or another dialog's type name.</summary>
     Public Seen As New List(Of String)
+    Private AnswerFailure As Exception
 
     Sub New()
         ' Mono 6.8 sometimes aborts at exit when it first meets ThreadAbortException while shutting
@@ -24,12 +25,14 @@ Public Module UI
                                      Dim answerer As New Windows.Forms.Timer With {.Interval = 50}
                                      Try
                                          Answers.Clear()
+                                         AnswerFailure = Nothing
                                          Seen.Clear()
                                          NewDatabase("radiomachine")
                                          NewDatabase("radiomachineLog")
                                          AddHandler answerer.Tick, AddressOf AnswerDialogs
                                          answerer.Start()
                                          body()
+                                         If AnswerFailure IsNot Nothing Then failure = AnswerFailure
                                      Catch ex As Exception
                                          failure = ex
                                      Finally
@@ -70,6 +73,11 @@ Public Module UI
         Return condition()
     End Function
 
+    ''' <summary>Queues steps to run on the next dialog, a T.</summary>
+    Public Sub AnswerWith(Of T As Form)(ByVal steps As Action(Of T))
+        Answers.Enqueue(Sub(f) steps(DirectCast(f, T)))
+    End Sub
+
     ''' <summary>Queues a click on the button with this text in the next dialog.</summary>
     Public Sub Answer(ByVal buttonText As String)
         Answers.Enqueue(Sub(f) Click(f, buttonText))
@@ -99,7 +107,17 @@ Public Module UI
                 Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Seen.Add(If(text Is Nothing, f.GetType.Name, CStr(text.GetValue(f))))
                 If Answers.Count > 0 Then
-                    Answers.Dequeue()(f)
+                    Dim answerIt = Answers.Dequeue()
+                    ' Run from the dialog's own message loop: the timer does not tick inside its own
+                    ' tick, so dialogs that the answer opens are answered in turn.
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            answerIt(f)
+                                                        Catch ex As Exception
+                                                            AnswerFailure = ex
+                                                            f.Close()
+                                                        End Try
+                                                    End Sub))
                 ElseIf text IsNot Nothing Then
                     f.Controls.OfType(Of Button).First.PerformClick()
                 Else
