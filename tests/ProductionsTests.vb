@@ -62,9 +62,12 @@ Public Class ProductionsTests
                 Dim p As New Productions ' on an empty table it opens ready for a new entry
                 p.Show()
                 Pump(100)
-                Answers.Enqueue(Sub(f) ' the open-file dialog: file name typed, then Open
-                                    AllControls(f).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = wav
-                                    Click(f, "Open")
+                Answers.Enqueue(Sub(f) ' the open-file dialog: its folder, then the file name typed, each with Open
+                                    Dim name = AllControls(f).OfType(Of ComboBox).First(Function(c) c.Text = "")
+                                    For Each typed In {folder, "Zap.WAV"}
+                                        name.Text = typed
+                                        Click(f, "Open")
+                                    Next
                                 End Sub)
                 p.btnBrowse.PerformClick()
                 Assert.Equal({"Zap", wav}, {p.editName.Text, p.editFileName.Text})

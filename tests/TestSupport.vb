@@ -41,8 +41,9 @@ Public Module UI
                                      End Try
                                  End Sub))
         worker.SetApartmentState(ApartmentState.STA)
+        worker.IsBackground = True
         worker.Start()
-        worker.Join()
+        If Not worker.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("Still running; dialogs seen: " & String.Join(" | ", Seen))
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
