@@ -100,7 +100,7 @@ Public Class AutoDJTests
                 ' The break time passes and the events timer ticks.
                 Dim passed = Now.AddSeconds(-1)
                 due.SetValue(main, passed)
-                GetType(frmMain).GetMethod("timerAutoDJEvents_Elapsed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {Nothing, Nothing})
+                Raise(main, "timerAutoDJEvents_Elapsed", Nothing, Nothing)
                 Assert.Equal(passed.AddMinutes(30), CDate(due.GetValue(main)))
                 Assert.True(WaitFor(Function() Sql("radiomachineLog", "SELECT COUNT(*) FROM Tracks_played WHERE type = 'Trailer'")(0).Equals(1L), 15000))
                 Assert.Equal({"Station_ID", "Commercial", "Trailer"}, Sql("radiomachineLog", "SELECT type FROM Tracks_played WHERE type <> 'song'"))
@@ -162,7 +162,7 @@ Public Class AutoDJTests
                 Dim main = MainWindow()
                 main.btnAutoDJ.PerformClick()
                 ' Ten seconds pass: the Auto DJ events timer's Elapsed handler runs.
-                main.GetType.GetMethod("timerAutoDJEvents_Elapsed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {Nothing, Nothing})
+                Raise(main, "timerAutoDJEvents_Elapsed", Nothing, Nothing)
                 Pump(200)
                 Assert.Equal(3, main.lvMainList.Items.Count)
                 Assert.Equal("All Music", main.lblPlaylistName.Text)

@@ -118,7 +118,7 @@ Public Class LogsHelpTests
                 Dim main = MainWithLibrary()
                 main.ContentsToolStripMenuItem.PerformClick()
                 main.IndexToolStripMenuItem.PerformClick()
-                GetType(Control).GetMethod("OnHelpRequested", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New HelpEventArgs(Drawing.Point.Empty)})
+                Raise(main, "OnHelpRequested", New HelpEventArgs(Drawing.Point.Empty))
                 Assert.True(WaitFor(Function() File.Exists(args) AndAlso File.ReadAllLines(args).Length = 3))
                 Dim chm = Path.Combine(Dir, "RadioMachineHelp.chm")
                 Assert.Equal({chm, chm, chm}, File.ReadAllLines(args))

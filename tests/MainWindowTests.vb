@@ -1,12 +1,6 @@
 ' J4 Browse, J5 Playing Next, J6 Player, J7 Production buttons: the real main window.
 Public Class MainWindowTests
 
-    ' Raises a control's protected On... event method where no control path exists (clicks on
-    ' headers, double-clicks, keys, drags).
-    Private Shared Sub Raise(ByVal target As Object, ByVal name As String, ByVal args As EventArgs)
-        target.GetType.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
-    End Sub
-
     ' A tagged MP3 of this length, listed in Tracks.
     Private Shared Sub Track(ByVal title As String, ByVal seconds As Double, Optional ByVal artist As String = "Artist")
         Dim file = MakeMp3(Path.Combine(Dir, "data", "tracks", title & ".mp3"), seconds, title, artist, title & " LP")

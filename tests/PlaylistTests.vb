@@ -11,11 +11,6 @@ Public Class PlaylistTests
         Return files
     End Function
 
-    ' Raises a control's protected OnXxx or a private handler of the main window, as a user action would.
-    Private Sub Raise(ByVal target As Object, ByVal method As String, ParamArray args() As Object)
-        target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
-    End Sub
-
     ' A drag (tracks, or files from a file manager) over the playlist being edited, dropped on a row.
     Private Sub DragTo(ByVal main As frmMain, ByVal data As DataObject, ByVal row As Integer)
         Dim bounds = main.lvCustomPlaylist.Items(row).Bounds

@@ -92,6 +92,12 @@ Public Module UI
                         End Sub)
     End Sub
 
+    ''' <summary>Calls a control's protected OnXxx or a private handler of the main window, where a user
+    ''' action (a header click, a key, a drag, time passing) has no other way in.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal method As String, ParamArray args() As Object)
+        target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
     Public Sub Click(ByVal f As Control, ByVal buttonText As String)
         Dim found = AllControls(f).OfType(Of Button).First(Function(b) b.Text = buttonText)
         found.PerformClick()
