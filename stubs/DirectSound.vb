@@ -9,26 +9,16 @@ Imports System.IO
 Namespace Global.Microsoft.DirectX.DirectSound
 
     Public Enum CooperativeLevel
-        Normal = 1
         Priority = 2
-        WritePrimary = 4
     End Enum
 
-    <Flags()>
     Public Enum BufferPlayFlags
         [Default] = 0
-        Looping = 1
     End Enum
 
     Public Class Device
-        Private mOwner As System.Windows.Forms.Control
-        Private mLevel As CooperativeLevel = CooperativeLevel.Normal
-
+        ' No sound is output, so there is no level to keep.
         Public Sub SetCooperativeLevel(ByVal owner As System.Windows.Forms.Control, ByVal level As CooperativeLevel)
-            If owner Is Nothing Then Throw New ArgumentNullException("owner")
-            If Not [Enum].IsDefined(GetType(CooperativeLevel), level) Then Throw New ArgumentException("Invalid cooperative level.", "level")
-            mOwner = owner
-            mLevel = level
         End Sub
     End Class
 
@@ -36,9 +26,7 @@ Namespace Global.Microsoft.DirectX.DirectSound
     Public Class SecondaryBuffer
         Private ReadOnly mByteRate As Integer   ' bytes per second, from the fmt chunk
         Private ReadOnly mLength As Integer     ' bytes of sound, from the data chunk
-        Private ReadOnly mBlockAlign As Integer
         Private mBase As Integer                ' position (bytes) when the stopwatch was started
-        Private mLooping As Boolean
         Private ReadOnly mClock As New Stopwatch
 
         ''' <summary>Reads the .wav header; throws if the file is missing or not a WAV.</summary>
@@ -58,7 +46,6 @@ Namespace Global.Microsoft.DirectX.DirectSound
                         r.ReadInt16()                   ' channels
                         r.ReadInt32()                   ' samples per second
                         mByteRate = r.ReadInt32()
-                        mBlockAlign = r.ReadInt16()
                         haveFmt = True
                     ElseIf id = "data" Then
                         ' A data chunk cut short by the end of the file holds only what is there.
@@ -77,7 +64,6 @@ Namespace Global.Microsoft.DirectX.DirectSound
         End Function
 
         Public Sub Play(ByVal priority As Integer, ByVal flags As BufferPlayFlags)
-            mLooping = (flags And BufferPlayFlags.Looping) <> 0
             If Not mClock.IsRunning Then mClock.Restart()
         End Sub
 
@@ -88,8 +74,6 @@ Namespace Global.Microsoft.DirectX.DirectSound
         End Sub
 
         Public Sub SetCurrentPosition(ByVal newPosition As Integer)
-            If newPosition < 0 OrElse newPosition > mLength Then Throw New ArgumentOutOfRangeException("newPosition")
-            If mBlockAlign > 1 Then newPosition -= newPosition Mod mBlockAlign
             mBase = newPosition
             If mClock.IsRunning Then mClock.Restart()
         End Sub
@@ -100,7 +84,6 @@ Namespace Global.Microsoft.DirectX.DirectSound
                 If Not mClock.IsRunning Then Return mBase
                 Dim p As Long = mBase + CLng(mClock.Elapsed.TotalSeconds * mByteRate)
                 If p < mLength Then Return CInt(p)
-                If mLooping AndAlso mLength > 0 Then Return CInt(p Mod mLength)
                 mClock.Reset()
                 mBase = 0
                 Return 0
