@@ -37,11 +37,17 @@ Namespace Global.System.Windows.Forms
         End Sub
     End Class
 
-    ''' <summary>F1 (HelpRequested) on a control given SetShowHelp True opens HelpNamespace.</summary>
+    ''' <summary>
+    ''' F1 (HelpRequested) on a control given SetShowHelp True, or on any control inside it that
+    ''' does not handle it itself, opens HelpNamespace. Mono raises the request on the focused
+    ''' control only and does not hand it on to the parent as Windows does, so the controls
+    ''' inside are listened to as well.
+    ''' </summary>
     Public Class HelpProvider
         Inherits Component
 
         Private ReadOnly _navigators As New Dictionary(Of Control, HelpNavigator)
+        Private ReadOnly _shown As New HashSet(Of Control)
 
         Public Property HelpNamespace As String
 
@@ -50,13 +56,31 @@ Namespace Global.System.Windows.Forms
         End Sub
 
         Public Sub SetShowHelp(ctl As Control, value As Boolean)
+            If value Then _shown.Add(ctl) Else _shown.Remove(ctl)
+            Listen(ctl)
+        End Sub
+
+        Private Sub Listen(ctl As Control)
             RemoveHandler ctl.HelpRequested, AddressOf OnHelpRequested
-            If value Then AddHandler ctl.HelpRequested, AddressOf OnHelpRequested
+            AddHandler ctl.HelpRequested, AddressOf OnHelpRequested
+            RemoveHandler ctl.ControlAdded, AddressOf OnControlAdded
+            AddHandler ctl.ControlAdded, AddressOf OnControlAdded
+            For Each child As Control In ctl.Controls
+                Listen(child)
+            Next
+        End Sub
+
+        Private Sub OnControlAdded(sender As Object, e As ControlEventArgs)
+            Listen(e.Control)
         End Sub
 
         Private Sub OnHelpRequested(sender As Object, e As HelpEventArgs)
-            If String.IsNullOrEmpty(HelpNamespace) Then Return
+            If e.Handled OrElse String.IsNullOrEmpty(HelpNamespace) Then Return
             Dim ctl As Control = DirectCast(sender, Control)
+            Do Until ctl Is Nothing OrElse _shown.Contains(ctl)
+                ctl = ctl.Parent
+            Loop
+            If ctl Is Nothing Then Return
             Dim navigator As HelpNavigator = HelpNavigator.TableOfContents
             _navigators.TryGetValue(ctl, navigator)
             Help.ShowHelp(ctl, HelpNamespace, navigator)

@@ -118,7 +118,10 @@ Public Class LogsHelpTests
                 Dim main = MainWithLibrary()
                 main.ContentsToolStripMenuItem.PerformClick()
                 main.IndexToolStripMenuItem.PerformClick()
-                Raise(main, "OnHelpRequested", New HelpEventArgs(Drawing.Point.Empty))
+                ' F1 reaches Mono's X11 driver as WM_HELP to the focused control alone.
+                main.lvMainList.Focus()
+                Assert.True(WaitFor(Function() main.ActiveControl Is main.lvMainList AndAlso main.lvMainList.Focused))
+                Raise(main.lvMainList, "WndProc", Message.Create(main.lvMainList.Handle, &H53, IntPtr.Zero, IntPtr.Zero))
                 Assert.True(WaitFor(Function() File.Exists(args) AndAlso File.ReadAllLines(args).Length = 3))
                 Dim chm = Path.Combine(Dir, "RadioMachineHelp.chm")
                 Assert.Equal({chm, chm, chm}, File.ReadAllLines(args))
