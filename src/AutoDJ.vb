@@ -35,7 +35,7 @@ Public Class AutoDJ_Productions
     Public Sub New()
         BuildProductionDataset()
 
-        If dsProductions.Tables(0).Rows.Count > 0 Then
+        If dsProductions.Tables.Count > 0 AndAlso dsProductions.Tables(0).Rows.Count > 0 Then
             HasProductions = True
             FillArrays()
             SetAdvertiserSequence(AdvertiserCount)
@@ -196,10 +196,10 @@ Public Class AutoDJ_Productions
             ProductionType = Type.Play_Commercial
         End If
 
-        ' A break with no commercials goes straight to the trailer and still moves on to the next
-        ' break size.
+        ' A break with no commercials goes straight to the trailer, if there is one, and still
+        ' moves on to the next break size.
         If ProductionType = Type.Play_Commercial AndAlso (AdvertiserCount = 0 Or NumberPerBreak(NumberPerBreakIndex) = 0) Then
-            ProductionType = Type.Play_Trailer
+            If TrailerCount > 0 Then ProductionType = Type.Play_Trailer
             NumberPerBreakIndex += 1
             If NumberPerBreakIndex = NumberPerBreak.Length Then NumberPerBreakIndex = 0
         End If
@@ -218,6 +218,9 @@ Public Class AutoDJ_Productions
                 Else
                     AdBreakPlaying = False
                 End If
+                ' A break with no commercials moves on to the next break size here.
+                If ProductionType <> Type.Play_Commercial Then NumberPerBreakIndex += 1
+                If NumberPerBreakIndex = NumberPerBreak.Length Then NumberPerBreakIndex = 0
 
             Case Type.Play_Commercial
 

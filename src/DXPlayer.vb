@@ -35,17 +35,20 @@ Public Class DXPlayer
     Public Sub SoundFileLocation(ByVal Path As String)
         If Not ApplicationBuffer = Nothing Then ApplicationBuffer.Stop()
         PathSoundFile = Path
-        LoadSoundFile(PathSoundFile)
+        ' A sound that was playing is not followed when the new file fails to load.
+        If Not LoadSoundFile(PathSoundFile) Then objTimer.Stop() : IsPlaying = False
     End Sub
 
     ''' <summary>
-    ''' On failure ApplicationBuffer keeps the previous, already stopped, buffer.
+    ''' The previous buffer is released first; on failure no buffer is left, so Play does nothing.
     ''' </summary>
     Private Function LoadSoundFile(ByVal name As String) As Boolean
 
         Try
+            If Not ApplicationBuffer = Nothing Then ApplicationBuffer.Dispose()
             ApplicationBuffer = New SecondaryBuffer(name, ApplicationDevice)
         Catch ex As Exception
+            ApplicationBuffer = Nothing
             MessageBox.Show("Unable to load sound FX File " & name, "DX Player")
             Return (False)
         End Try

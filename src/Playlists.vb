@@ -294,7 +294,7 @@ Public Class Playlists
 
 
         Dim delim As Char = Chr(92)
-        Dim removeMP3() As Char = ".mp3".ToCharArray
+        Dim removeMP3 As String = ".mp3"
         'empty the listbox
         frmMain1.lvCustomPlaylist.Items.Clear()
         frmMain1.lvCustomPlaylist.BeginUpdate()
@@ -318,7 +318,7 @@ Public Class Playlists
                 Dim words As String()
                 words = FileName.Split(delim)
                 track = words(words.Length - 1)
-                track = track.TrimEnd(removeMP3)
+                If track.EndsWith(removeMP3, StringComparison.OrdinalIgnoreCase) Then track = track.Remove(track.Length - removeMP3.Length)
                 artist = "[no tag]"
             End If
 
@@ -508,7 +508,7 @@ Public Class Playlists
 
 
         Dim delim As Char = Chr(92)
-        Dim removeMP3() As Char = ".mp3".ToCharArray
+        Dim removeMP3 As String = ".mp3"
         'empty the listbox
         frmMain1.lvMainList.Items.Clear()
         frmMain1.lvMainList.BeginUpdate()
@@ -537,7 +537,7 @@ Public Class Playlists
                 Dim words As String()
                 words = FileName.Split(delim)
                 track = words(words.Length - 1)
-                track = track.TrimEnd(removeMP3)
+                If track.EndsWith(removeMP3, StringComparison.OrdinalIgnoreCase) Then track = track.Remove(track.Length - removeMP3.Length)
                 artist = "[no tag]"
             End If
 

@@ -108,8 +108,10 @@ Public Class Productions
         btnAdd.Enabled = True
         btnDelete.Enabled = True
         'Refresh the listview
-        lvProductions.Items(i).Selected = True
-        lvProductions.Items(i).EnsureVisible()
+        If lvProductions.Items.Count > i Then
+            lvProductions.Items(i).Selected = True
+            lvProductions.Items(i).EnsureVisible()
+        End If
 
     End Function
 

@@ -30,6 +30,7 @@ Public Class buttonArray
         ' Removing from the end keeps the remaining indexes valid while the loop runs.
         Do Until Count = 0
             HostForm.Controls.Remove(Item(Count - 1))
+            Item(Count - 1).Dispose()
             List.RemoveAt(Count - 1)
         Loop
     End Sub

@@ -296,6 +296,7 @@ Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.Eve
 	End If
 
 	btnApply.Enabled = True
+	SearchPathsChanged = True
 End Sub
 
 ' -----------------------------------------------------------
@@ -306,7 +307,6 @@ Private Sub lbFilePaths_SelectedIndexChanged(ByVal sender As System.Object, ByVa
 ' get turned on.
 ' -----------------------------------------------------------
 	btnRemove.Enabled = True
-	SearchPathsChanged = True
 End Sub
 
 ' -----------------------------------------------------------
@@ -321,6 +321,7 @@ Private Sub editAdminPW_Leave(ByVal sender As Object, ByVal e As System.EventArg
 		FormVerifyPassword = New frmConfirmPassword
 		FormVerifyPassword.Password = editAdminPW.Text
 		FormVerifyPassword.ShowDialog()
+		FormVerifyPassword.Dispose()
 
 		If FormVerifyPassword.DialogResult = DialogResult.Cancel Then
 			editAdminPW.Text = ""

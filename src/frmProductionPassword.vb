@@ -13,7 +13,8 @@ Public Class frmProductionPassword
 
         'see it the password entered is the same as the password
         ' in the options table.
-        If AdminPW <> Me.editPassword.Text Then
+        ' String.Equals tells a password that could not be read (Nothing) from an empty one.
+        If Not String.Equals(AdminPW, Me.editPassword.Text) Then
             MsgBox("The Passwords do not match.", MsgBoxStyle.Exclamation)
             ' Keeps the dialog open with the typed text selected, so the next keystrokes replace
             ' it.
@@ -83,12 +84,13 @@ Public Class frmProductionPassword
                 If i = 3 Then Exit Do
             Loop
 
-            If MyConnection.State = ConnectionState.Open Then MyConnection.Close()
             If Not MySqlDataReader Is Nothing Then MySqlDataReader = Nothing
         Catch ex As Exception
 
             MsgBox(ex.ToString)
 
+        Finally
+            If MyConnection.State = ConnectionState.Open Then MyConnection.Close()
         End Try
         AdminPW = myOptions(2)
 

@@ -30,6 +30,7 @@ Public Class frmSchedule
         obj.ShowDialog()
 
         Display = obj.DialogResult
+        obj.Dispose()
 
         Me.Close()
 
@@ -140,6 +141,7 @@ Public Class frmSchedule
             obj.ShowDialog()
 
             Display = obj.DialogResult
+            obj.Dispose()
 
             Me.Close()
 

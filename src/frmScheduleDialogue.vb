@@ -1,6 +1,9 @@
 Imports System.ComponentModel
 Public Class frmScheduleDialogue
-
+    ''' <summary>
+    ''' Set by the Edit button, the one choice reported as Cancel.
+    ''' </summary>
+    Private EditChosen As Boolean = False
 
     Private Sub btnDisplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplay.Click
 
@@ -12,6 +15,7 @@ Public Class frmScheduleDialogue
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
 
         ' Edit is reported as Cancel, so callers must not treat Cancel as a dismissal.
+        EditChosen = True
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
 
@@ -24,8 +28,9 @@ Public Class frmScheduleDialogue
 
     Private Sub frmConfirmation_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        ' Closing from the title bar leaves None; Abort marks it as no choice.
-        If Me.DialogResult = DialogResult.None Then
+        ' Closing from the title bar leaves None, or Cancel where the framework sets it before
+        ' Closing; Abort marks it as no choice.
+        If Me.DialogResult = DialogResult.None Or (Me.DialogResult = DialogResult.Cancel And Not EditChosen) Then
             Me.DialogResult = DialogResult.Abort
         End If
 

@@ -24,6 +24,7 @@ Namespace Global.Microsoft.DirectX.DirectSound
 
     ''' <summary>A sound loaded from a PCM .wav file.</summary>
     Public Class SecondaryBuffer
+        Implements IDisposable
         Private ReadOnly mByteRate As Integer   ' bytes per second, from the fmt chunk
         Private ReadOnly mLength As Integer     ' bytes of sound, from the data chunk
         Private mBase As Integer                ' position (bytes) when the stopwatch was started
@@ -89,6 +90,11 @@ Namespace Global.Microsoft.DirectX.DirectSound
                 Return 0
             End Get
         End Property
+
+        ''' <summary>Releases the sound; here only its clock is held.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            mClock.Reset()
+        End Sub
 
         Public Shared Operator =(ByVal a As SecondaryBuffer, ByVal b As SecondaryBuffer) As Boolean
             Return a Is b

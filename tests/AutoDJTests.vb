@@ -65,6 +65,13 @@ Public Class AutoDJTests
                 Assert.Equal(3, productions.BreaksPerHour)
                 Dim breaks = String.Join("", Items(productions, 16).Select(Function(t) If(t.Length = 1, "c", t(0))))
                 Assert.Equal("SccccTSccc" & "TScccT", breaks)
+                ' One advertiser: one commercial an hour, in every other break.
+                Sql("radiomachine", "DELETE FROM Productions WHERE Advertiser > 'A'")
+                productions = New AutoDJ_Productions
+                Assert.Equal("SATSTSAT", String.Join("", Items(productions, 8).Select(Function(t) t(0))))
+                ' Productions that cannot be read leave Auto DJ to the music.
+                Sql("radiomachine", "DROP TABLE Productions")
+                Assert.False(New AutoDJ_Productions().HasProductions)
             End Sub)
     End Sub
 

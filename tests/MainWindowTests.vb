@@ -206,6 +206,13 @@ Public Class MainWindowTests
                 fx(0).PerformClick()
                 Assert.Equal("Stop", fx(0).Text)
                 Assert.True(WaitFor(Function() fx(0).Text = "Boom", 2000))
+                ' A sound file that no longer loads leaves nothing to play, not the sound before it.
+                Sql("radiomachine", "UPDATE Productions SET FileName = '/nowhere/boom.wav' WHERE Name = 'Boom'")
+                main.RadioButton1.Checked = True
+                main.RadioButton4.Checked = True
+                Assert.Contains("Unable to load sound FX File /nowhere/boom.wav", Seen)
+                buttons()(0).PerformClick()
+                Assert.False(CType(GetType(frmMain).GetProperty("soundPlayer0", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), DXPlayer).IsPlaying)
             End Sub)
     End Sub
 

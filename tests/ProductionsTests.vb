@@ -51,6 +51,14 @@ Public Class ProductionsTests
                 Assert.Equal({"frmProductionPassword", "frmProductionPassword", "The Passwords do not match.", "Productions"}, Seen)
                 Assert.Equal({"A1", "A2", "B1", "Dawn ID", "Noon ID"}, Rows("Name"))
                 Assert.Equal({"Dawn ID", "Noon ID"}, AllControls(main).OfType(Of Button).Where(Function(b) b.Text.EndsWith(" ID")).Select(Function(b) b.Text).OrderBy(Function(t) t))
+                ' With no password to be read from the options, an empty one does not open the editor.
+                Sql("radiomachine", "DELETE FROM options")
+                AnswerWith(Of frmProductionPassword)(Sub(f)
+                                                    f.btnOK.PerformClick()
+                                                    f.btnCancel.PerformClick()
+                                                End Sub)
+                main.ProductionsToolStripMenuItem.PerformClick()
+                Assert.Equal("The Passwords do not match.", Seen.Last)
             End Sub)
     End Sub
 
