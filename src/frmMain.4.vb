@@ -62,7 +62,7 @@ Partial Public Class frmMain
                     Label1.Text = "0:00"
                     MediaPlayer1.URL = LVImmediatePlaylist.Items(0).SubItems(6).Text
                     MediaPlayer1.Ctlcontrols.stop()
-                    Label2.Text = CStr(CLng(MediaPlayer1.currentMedia.duration) \ 60) + ":" + CStr(CLng(MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+                    Label2.Text = CStr(CLng(MediaPlayer1.currentMedia.duration) \ 60) + ":" + CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
                 Else
                     MediaPlayer_Play()
                 End If
@@ -105,7 +105,7 @@ Partial Public Class frmMain
 
             ' While duration is still 0 the list's time text stays. A duration of 245.6 s shows as
             ' "4:06".
-            If MediaPlayer1.currentMedia.duration <> 0 Then Label2.Text = CStr(CLng(MediaPlayer1.currentMedia.duration) \ 60) + ":" + CStr(CLng(MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+            If MediaPlayer1.currentMedia.duration <> 0 Then Label2.Text = CStr(CLng(MediaPlayer1.currentMedia.duration) \ 60) + ":" + CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
 
             Label3.Text = "Playing"
             btnPause.Text = "||"
@@ -455,6 +455,8 @@ Partial Public Class frmMain
             cnRadioMachine.Open()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            lvMainList.EndUpdate()
+            Exit Sub
         End Try
 
         ' At start the rows are counted with a separate pass over the table; otherwise the count

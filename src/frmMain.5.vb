@@ -185,8 +185,8 @@ Partial Public Class frmMain
                 lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
                 Label1.Text = "0:00"
                 ' Duration is in seconds. For 185.4 seconds, minutes are 185 \ 60 = 3 and seconds
-                ' are 5.4 \ 1 = 5, padded to "05", giving "3:05".
-                Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr((MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+                ' are 185 Mod 60 = 5, padded to "05", giving "3:05".
+                Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
                 TrackBar1.Value = 0
             End If
         Else
@@ -546,7 +546,7 @@ Partial Public Class frmMain
             Banner = Nothing
             lblTitle.Text = LVImmediatePlaylist.Items(0).Text
             lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
-            Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr((MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+            Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
 
         Else
             MediaPlayer1.URL = ""
@@ -598,7 +598,7 @@ Partial Public Class frmMain
                     Label1.Text = "0:00"
                     MediaPlayer1.URL = LVImmediatePlaylist.Items(0).SubItems(6).Text
                     MediaPlayer1.Ctlcontrols.stop()
-                    Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr((MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+                    Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
                     TrackBar1.Value = 0
 
                     Me.TrackBar1.Refresh()
@@ -615,7 +615,7 @@ Partial Public Class frmMain
         ' Once the player reports Playing, the current media's duration is read again for the
         ' total-time label.
         If MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
-            Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr((MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+            Label2.Text = CStr(MediaPlayer1.currentMedia.duration \ 60) & ":" & CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
         End If
 
     End Sub
@@ -655,14 +655,14 @@ Partial Public Class frmMain
             End While
 
 
-            If dbSP.State = ConnectionState.Open Then dbSP.Close()
-
             If Not dtrSP Is Nothing Then
                 dtrSP = Nothing
             End If
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If dbSP.State = ConnectionState.Open Then dbSP.Close()
         End Try
 
         Return MyTotalPaths

@@ -292,7 +292,7 @@ Partial Public Class frmMain
                     lvCustomPlaylist.Items(DestinationIndex).Selected = True
                 Else
                     lvCustomPlaylist.Items.Insert(lvCustomPlaylist.Items.Count - 1, li)
-                    lvCustomPlaylist.Items(lvCustomPlaylist.Items.Count - 1).Selected = True
+                    lvCustomPlaylist.Items(lvCustomPlaylist.Items.Count - 2).Selected = True
                 End If
 
             Next
@@ -418,7 +418,7 @@ Partial Public Class frmMain
                             ' The \ operator rounds each Double operand to a whole number before
                             ' dividing, so a duration of 245.7 s shows as 4:06.
                             Label2.Text = MediaPlayer1.currentMedia.duration \ 60 & ":" & _
-                                            ((MediaPlayer1.currentMedia.duration Mod 60) \ 1).ToString.PadLeft(2, "0")
+                                            (CLng(MediaPlayer1.currentMedia.duration) Mod 60).ToString.PadLeft(2, "0")
                         Else
                             MediaPlayer1.URL = ""
                             lblTitle.Text = ""
@@ -882,7 +882,7 @@ Partial Public Class frmMain
 
         End While
 
-        If Not (MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying) Or MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then timerStartPlay.Start()
+        If Not (MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Or MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused) Then timerStartPlay.Start()
 
     End Sub
 

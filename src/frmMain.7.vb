@@ -73,7 +73,7 @@ Partial Public Class frmMain
             End If
             ' A ListViewItem can belong to only one ListView, so a clone is inserted; the original
             ' stays where it is unless the removal below turns the copy into a move.
-            lv.Items.Insert(liObject.Index, lvItem.Clone)
+            Dim Dropped As ListViewItem = lv.Items.Insert(liObject.Index, lvItem.Clone)
 
 
             ' DragSource comes from the MouseDown handlers: a drag within this list becomes a
@@ -81,7 +81,7 @@ Partial Public Class frmMain
             If DragSource = "LVImmediatePlaylist" Then lvItem.Remove()
             'Highlight the track above "[Drop Track Here...]", so that a track dragged to "[Drop Track Here...]"
             'will be placed before it, not after
-            LVImmediatePlaylist.Items(liObject.Index - 1).Selected = True
+            Dropped.Selected = True
             LVImmediatePlaylist.Refresh()
 
             'Go straight to playing the first item.  This is because there's no other way of playing it.
@@ -98,9 +98,9 @@ Partial Public Class frmMain
                 lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
                 Label1.Text = "0:00" 'track progress in minutes:seconds
                 ' For a duration of 245.7 s the minutes are CLng(245.7) \ 60 = 4 and the seconds
-                ' CLng(5.7) = 6, padded to "06", giving "4:06".
+                ' CLng(245.7) Mod 60 = 6, padded to "06", giving "4:06".
                 Label2.Text = CLng(MediaPlayer1.currentMedia.duration) \ 60 & ":" & _
-                  CStr(CLng(MediaPlayer1.currentMedia.duration Mod 60) \ 1).PadLeft(2, "0"c)
+                  CStr(CLng(MediaPlayer1.currentMedia.duration) Mod 60).PadLeft(2, "0"c)
                 TrackBar1.Value = 0
             End If
 
@@ -382,7 +382,7 @@ Partial Public Class frmMain
                 'check for playlist name
                 If editPlaylistName.Text = "" Then
                     Response = MsgBox("Please enter a name for the playlist.", MsgBoxStyle.OkCancel + _
-                      MsgBoxStyle.Critical + MsgBoxStyle.Question)
+                      MsgBoxStyle.Critical)
                     ' OK keeps the editor open so a name can be typed; Cancel skips adding the row
                     ' and closes the editor.
                     If Response = MsgBoxResult.Ok Then
@@ -593,14 +593,14 @@ Partial Public Class frmMain
                 AddToPlaylist(liObject.Index)
             Else
                 'Insert the item in the specified location
-                lv.Items.Insert(liObject.Index, lvItem.Clone)
+                Dim Dropped As ListViewItem = lv.Items.Insert(liObject.Index, lvItem.Clone)
 
                 'Finally remove the item from the ListView (done so that a move can be simulated)
                 lvItem.Remove()
 
                 'Highlight the track above "[Drop Track Here...]", so that a track dragged to "[Drop Track Here...]"
                 'will be placed before it, not after
-                lvCustomPlaylist.Items(lvCustomPlaylist.SelectedItems(0).Index - 1).Selected = True
+                Dropped.Selected = True
                 lvCustomPlaylist.Refresh()
             End If
         End If

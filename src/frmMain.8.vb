@@ -174,8 +174,8 @@ Partial Public Class frmMain
                             Dim Searchstring As Char() = ("\").ToCharArray()
                             strArray = arrayPaths(x).Split(Searchstring)
                             sTitle = strArray(strArray.Length - 1)
-                            Dim SearchTitlestring As Char() = (".mp3").ToCharArray()
-                            sTitle = sTitle.TrimEnd(SearchTitlestring)
+                            Dim SearchTitlestring As String = ".mp3"
+                            If sTitle.EndsWith(SearchTitlestring, StringComparison.OrdinalIgnoreCase) Then sTitle = sTitle.Remove(sTitle.Length - SearchTitlestring.Length)
 
                             sArtist = "[no tag]"
                         End If

@@ -53,9 +53,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub PlayingNextQueuesFromMainListAndMovesByDrag()
         Run(Sub()
-                For Each t In {"A", "B", "C", "D"}
+                For Each t In {"A", "B", "C"}
                     Track(t, 1, "By " & t)
                 Next
+                Track("D", 59.8, "By D") ' its length rounds to a whole minute
                 Dim main = MainWindow()
                 Dim queue = main.LVImmediatePlaylist
                 PlayNext(main, "A")
@@ -78,9 +79,12 @@ Public Class MainWindowTests
                                  Raise(queue, "OnDragDrop", args)
                              End Sub
                 dragTo(main.lvMainList, main.lvMainList.Items(3), 0)
-                Assert.Equal(("D,A,B,C,", "D"), (Queued(main), main.lblTitle.Text))
+                Assert.Equal(("D,A,B,C,", "D", "1:00"), (Queued(main), main.lblTitle.Text, main.Label2.Text))
                 dragTo(queue, queue.Items(3), 1)
                 Assert.Equal(("D,C,A,B,", "D"), (Queued(main), main.lblTitle.Text))
+                ' A row dropped back onto itself stays where it was.
+                dragTo(queue, queue.Items(1), 1)
+                Assert.Equal(("D,C,A,B,", "C"), (Queued(main), queue.SelectedItems(0).Text))
             End Sub)
     End Sub
 

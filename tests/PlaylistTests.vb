@@ -201,6 +201,8 @@ Public Class PlaylistTests
                 Raise(main.lvCustomPlaylist, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 DragTo(main, New DataObject(second), 0)
                 Assert.Equal(moved, Titles(main.lvCustomPlaylist)(0))
+                DragTo(main, New DataObject(main.lvCustomPlaylist.Items(0)), 0)
+                Assert.Equal(moved, Titles(main.lvCustomPlaylist)(0))
                 main.lvCustomPlaylist.SelectedItems.Clear()
                 main.lvCustomPlaylist.Items(1).Selected = True
                 Raise(main.lvCustomPlaylist, "OnDoubleClick", EventArgs.Empty)
@@ -217,19 +219,21 @@ Public Class PlaylistTests
                 MakeMp3(Path.Combine(folder, "sub", "b.mp3"), 2, "Beta")
                 File.WriteAllText(Path.Combine(folder, "notes.txt"), "x")
                 Dim lone = MakeMp3(Path.Combine(NewFolder("one"), "c.mp3"), 1, "Gamma")
+                Dim untagged = Path.Combine(NewFolder("plain"), "Temp") ' titled by its file name
+                MakeMp3(untagged & ".mp3", 1, Nothing)
                 Dim main = MainWindow()
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
                 main.editPlaylistName.Text = "Dropped"
-                DragTo(main, New DataObject(DataFormats.FileDrop, {folder, lone}), 0)
-                Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
-                Assert.Equal("Duration 0:00:04", main.lblTotalTime.Text)
+                DragTo(main, New DataObject(DataFormats.FileDrop, {folder, lone, untagged & ".mp3"}), 0)
+                Assert.Equal({untagged, "Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t, StringComparer.Ordinal).ToArray)
+                Assert.Equal("Duration 0:00:05", main.lblTotalTime.Text)
                 Assert.Equal("Alpha,Beta,Gamma", Db("SELECT Name FROM tracks_1 WHERE playlist = 1 AND Artist = 'Artist' ORDER BY Name"))
                 Answer("Skip All")
                 DragTo(main, New DataObject(DataFormats.FileDrop, {folder}), 0)
-                Assert.Equal("3", Db("SELECT COUNT(*) FROM tracks_1"))
+                Assert.Equal("4", Db("SELECT COUNT(*) FROM tracks_1"))
                 main.btnFinished.PerformClick()
                 main.EditPlaylistsToolStripMenuItem.PerformClick()
-                Assert.Equal({"Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t).ToArray)
+                Assert.Equal({untagged, "Alpha", "Beta", "Gamma"}, Titles(main.lvCustomPlaylist).OrderBy(Function(t) t, StringComparer.Ordinal).ToArray)
             End Sub)
     End Sub
 
