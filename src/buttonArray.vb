@@ -35,7 +35,7 @@ Public Class buttonArray
         Loop
     End Sub
     Public Sub ClickHandler(ByVal sender As Object, ByVal e As EventArgs)
-        Dim frm As New frmMain
+        Dim frm As frmMain
         ' The host passed to New must be a frmMain, because ProdButtonClick is reached through
         ' this conversion.
         frm = HostForm

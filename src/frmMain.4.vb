@@ -384,12 +384,13 @@ Partial Public Class frmMain
                 If i = 3 Then Exit Do
             Loop
 
-            If cnRadioMachine.State = ConnectionState.Open Then cnRadioMachine.Close()
             If Not drOptions Is Nothing Then drOptions = Nothing
 
         Catch ex As Exception
             'Something went wrong, whilst trying to open the connection
             MsgBox(ex.ToString)
+        Finally
+            If cnRadioMachine.State = ConnectionState.Open Then cnRadioMachine.Close()
         End Try
 
         ' Rows that were never read leave Nothing, which compares equal to "" here and so counts
