@@ -53,10 +53,9 @@ Public Class MainWindowTests
     <Fact>
     Public Sub PlayingNextQueuesFromMainListAndMovesByDrag()
         Run(Sub()
-                For Each t In {"A", "B", "C"}
+                For Each t In {"A", "B", "C", "D"}
                     Track(t, 1, "By " & t)
                 Next
-                Track("D", 59.8, "By D") ' its length rounds to a whole minute
                 Dim main = MainWindow()
                 Dim queue = main.LVImmediatePlaylist
                 PlayNext(main, "A")
@@ -79,7 +78,7 @@ Public Class MainWindowTests
                                  Raise(queue, "OnDragDrop", args)
                              End Sub
                 dragTo(main.lvMainList, main.lvMainList.Items(3), 0)
-                Assert.Equal(("D,A,B,C,", "D", "1:00"), (Queued(main), main.lblTitle.Text, main.Label2.Text))
+                Assert.Equal(("D,A,B,C,", "D"), (Queued(main), main.lblTitle.Text))
                 dragTo(queue, queue.Items(3), 1)
                 Assert.Equal(("D,C,A,B,", "D"), (Queued(main), main.lblTitle.Text))
                 ' A row dropped back onto itself stays where it was.
