@@ -226,6 +226,11 @@ Public Class Productions
 
     Private Sub Productions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BuildDataset()
+        ' A load that failed has shown its error; with no table to show, the form closes.
+        If dsProductions.Tables.Count = 0 Then
+            Me.Close()
+            Exit Sub
+        End If
         ' Enter the 1st row of data
         i = 0
         ' List view init

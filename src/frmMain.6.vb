@@ -415,9 +415,11 @@ Partial Public Class frmMain
                             lblTitle.Text = LVImmediatePlaylist.Items(0).Text
                             lblArtist.Text = LVImmediatePlaylist.Items(0).SubItems(1).Text
                             Label1.Text = "0:00"
-                            ' The \ operator rounds each Double operand to a whole number before
-                            ' dividing, so a duration of 245.7 s shows as 4:06.
-                            Label2.Text = MediaPlayer1.currentMedia.duration \ 60 & ":" & _
+                            ' Until the media opens its duration is 0 and the list's time text
+                            ' stays. The \ operator rounds each Double operand to a whole number
+                            ' before dividing, so a duration of 245.7 s shows as 4:06.
+                            Label2.Text = LVImmediatePlaylist.Items(0).SubItems(5).Text
+                            If MediaPlayer1.currentMedia.duration <> 0 Then Label2.Text = MediaPlayer1.currentMedia.duration \ 60 & ":" & _
                                             (CLng(MediaPlayer1.currentMedia.duration) Mod 60).ToString.PadLeft(2, "0")
                         Else
                             MediaPlayer1.URL = ""
