@@ -142,8 +142,8 @@ Public Class CommercialLog
             myData = myCmd.ExecuteReader()
             Do While myData.Read()
                 If Not IsDBNull(myData(0)) Then
-                    Dim StrSong As String = myData(0)
-                    If StrSong <> "" Then cboAdvertiser.Items.Add(StrSong)
+                    Dim StrAdvertiser As String = myData(0)
+                    If StrAdvertiser <> "" Then cboAdvertiser.Items.Add(StrAdvertiser)
                 End If
             Loop
             myData.Close()

@@ -886,7 +886,7 @@ Public Class Playlists
 
     Public Function GetPlaylist(ByVal i As Integer) As Playlist
 
-        Dim newObject As System.DBNull = System.DBNull.Value
+        Dim NullValue As System.DBNull = System.DBNull.Value
         Dim thisPlaylist As New Playlist
 
         If dsPlaylists.Tables(0).Rows.Count > 0 Then
@@ -894,7 +894,7 @@ Public Class Playlists
             thisPlaylist.Number = CInt(dsPlaylists.Tables(0).Rows(i)("playlist_number"))
 
             ' Null name and description become "". The other columns are converted as stored.
-            If newObject.Equals(dsPlaylists.Tables(0).Rows(i)("playlist_name")) Then
+            If NullValue.Equals(dsPlaylists.Tables(0).Rows(i)("playlist_name")) Then
                 thisPlaylist.Name = ""
             Else
                 thisPlaylist.Name = CStr(dsPlaylists.Tables(0).Rows(i)("playlist_name"))
@@ -908,7 +908,7 @@ Public Class Playlists
 
             thisPlaylist.Shuffle = CBool(dsPlaylists.Tables(0).Rows(i)("shuffle"))
 
-            If newObject.Equals(dsPlaylists.Tables(0).Rows(i)("playlist_description")) Then
+            If NullValue.Equals(dsPlaylists.Tables(0).Rows(i)("playlist_description")) Then
                 thisPlaylist.Description = ""
             Else
                 thisPlaylist.Description = CStr(dsPlaylists.Tables(0).Rows(i)("playlist_description"))

@@ -22,7 +22,7 @@ Public Class frmDisplayPlaylists
     ''' This is the list box index. Empty menu entries are skipped, so with entries "A", "", "B"
     ''' picking "B" gives 1, not 2.
     ''' </summary>
-    Public playlistNumber As Short
+    Public playlistIndex As Short
     Private Sub DisplayPlaylists_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cursor.Current = Cursors.WaitCursor
         Dim strPlaylist As String
@@ -52,7 +52,7 @@ Public Class frmDisplayPlaylists
     Private Sub btnDisplayPlaylist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayPlaylist.Click
         Dim newPlaylist As New Playlist
         If lbPlaylists.SelectedIndex > -1 Then
-            playlistNumber = lbPlaylists.SelectedIndex
+            playlistIndex = lbPlaylists.SelectedIndex
             ' Setting DialogResult on a modal form already closes it.
             Me.DialogResult = DialogResult.OK
             Me.Close()
@@ -64,7 +64,7 @@ Public Class frmDisplayPlaylists
     Private Sub lbPlaylists_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbPlaylists.DoubleClick
         Dim newPlaylist As New Playlist
         If lbPlaylists.SelectedIndex > -1 Then
-            playlistNumber = lbPlaylists.SelectedIndex
+            playlistIndex = lbPlaylists.SelectedIndex
             Me.DialogResult = DialogResult.OK
         End If
         ' This closes even with nothing selected, and the caller then gets no OK result.

@@ -977,13 +977,13 @@ Partial Public Class frmMain
     Private Sub Search()
 
         Dim SearchWord As String
-        Dim StringPosition As Integer
+        Dim SearchLength As Integer
         Dim SearchResult As Integer
 
         SearchWord = txtSearch.Text
         SearchResult = 1
-        StringPosition = txtSearch.Text.Length
-        If StringPosition = 0 Then Exit Sub 'if there is no text to find
+        SearchLength = txtSearch.Text.Length
+        If SearchLength = 0 Then Exit Sub 'if there is no text to find
 
         Do
             If SearchIndex > lvMainList.Items.Count - 1 Then
@@ -996,8 +996,8 @@ Partial Public Class frmMain
                 Dim ss As String = lvMainList.Items(SearchIndex).SubItems(SortColumn).Text
                 Dim OtherStringPosition As Integer
                 ' Text shorter than the search word is skipped, because this range is then empty.
-                For OtherStringPosition = 0 To ss.Length - StringPosition
-                    SearchResult = String.Compare(SearchWord, 0, ss, OtherStringPosition, StringPosition, True)
+                For OtherStringPosition = 0 To ss.Length - SearchLength
+                    SearchResult = String.Compare(SearchWord, 0, ss, OtherStringPosition, SearchLength, True)
                     Application.DoEvents()
                     If SearchResult = 0 Then Exit For
                 Next

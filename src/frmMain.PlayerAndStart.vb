@@ -256,15 +256,15 @@ Partial Public Class frmMain
                 'Handles coarse and fine positioning of audio file by scroll bar
                 Dim dblScrollPosition As Double
                 Dim intMediaLength As Integer
-                Dim int_Millisecs As Integer
+                Dim int_Seconds As Integer
 
                 ' TrackBar runs 0 to 1000. Value 500 on a 240 s track gives 240000 * 0.5 / 1000 =
                 ' 120, which is seconds, the unit currentPosition takes.
                 dblScrollPosition = CDbl(TrackBar1.Value / 1000)
                 intMediaLength = CInt(MediaPlayer1.currentMedia.duration * 1000)
 
-                int_Millisecs = CInt(intMediaLength * dblScrollPosition / 1000)
-                MediaPlayer1.Ctlcontrols.currentPosition = CDbl(int_Millisecs)
+                int_Seconds = CInt(intMediaLength * dblScrollPosition / 1000)
+                MediaPlayer1.Ctlcontrols.currentPosition = CDbl(int_Seconds)
             Else
                 TrackBar1.Value = 0
             End If

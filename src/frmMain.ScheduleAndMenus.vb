@@ -15,7 +15,7 @@ Partial Public Class frmMain
         Dim intP As Integer
         Dim fileCounter As Integer
         Dim blnExists As Boolean = False
-        Dim blnLookForDupes As Boolean = False
+        Dim blnAbortAllAdds As Boolean = False
         Dim lvi As ListViewItem
         Dim intMins As Integer
         Dim intSecs As Integer
@@ -118,7 +118,7 @@ Partial Public Class frmMain
                         If DR = DialogResult.Cancel Then blnSkipAll = True
                         ' Abort ends the scan, and the add loop below is then skipped, so none of
                         ' the selected files are added.
-                        If DR = DialogResult.Abort Then blnLookForDupes = True
+                        If DR = DialogResult.Abort Then blnAbortAllAdds = True
                     Else
                         blnExists = False
                     End If
@@ -130,10 +130,10 @@ Partial Public Class frmMain
                         Exit For
                     End If
                 Next
-                If blnLookForDupes Then Exit For
+                If blnAbortAllAdds Then Exit For
             Next
 
-            If Not blnLookForDupes Then
+            If Not blnAbortAllAdds Then
                 For x = 0 To arrayPaths.Length - 1
                     If arrayPaths(x) <> "" Then
                         ReadTagInfo(arrayPaths(x))
@@ -307,10 +307,10 @@ Partial Public Class frmMain
         ' In make-playlist mode the Playlists instance is kept, because editing goes on using it.
         If Not MakePlaylistMode Then Playlists1 = Nothing
 
-        StartTimer()
+        CheckNextPlaylistStartTime()
     End Sub
 
-    Private Sub StartTimer()
+    Private Sub CheckNextPlaylistStartTime()
         ' This only warns. The playlist is started by timerAutoDJEvents_Elapsed once StartTime has
         ' passed. Playlists with no duration or without AutoPlay are not checked.
         If NextPlaylist.Duration > 0 And NextPlaylist.AutoPlay Then
@@ -660,7 +660,7 @@ Partial Public Class frmMain
             form.playlists3 = Playlists1
             form.ShowDialog(Me)
 
-            intSelectedPlaylist = form.playlistNumber
+            intSelectedPlaylist = form.playlistIndex
             If form.DialogResult = DialogResult.Cancel Then Exit Sub
 
             Cursor.Current = Cursors.WaitCursor
@@ -704,8 +704,8 @@ Partial Public Class frmMain
         If Not IO.File.Exists(lvMainList.SelectedItems(0).SubItems(6).Text) Then
             ' Both the Tracks table and the tracks_1 table hold a row for the same file path, so
             ' both are cleared.
-            DeleteTrackRecordsFromTracks(lvMainList.SelectedItems(0).SubItems(6).Text, "Tracks")
-            DeleteTrackRecordsFromTracks(lvMainList.SelectedItems(0).SubItems(6).Text, "tracks_1")
+            DeleteTrackRecordsFromTable(lvMainList.SelectedItems(0).SubItems(6).Text, "Tracks")
+            DeleteTrackRecordsFromTable(lvMainList.SelectedItems(0).SubItems(6).Text, "tracks_1")
             lvMainList.SelectedItems(0).Remove()
         End If
 
@@ -715,7 +715,7 @@ Partial Public Class frmMain
 
 #Region "Delete file"
 
-    Private Sub DeleteTrackRecordsFromTracks(ByVal track As String, ByVal table As String)
+    Private Sub DeleteTrackRecordsFromTable(ByVal track As String, ByVal table As String)
 
         Dim strLocation As String = Application.StartupPath & "\radiomachine.mdb"
         Dim myConnection As System.Data.OleDb.OleDbConnection

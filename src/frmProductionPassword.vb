@@ -9,7 +9,7 @@ Public Class frmProductionPassword
     Dim AdminPW As String
 
 
-    Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         'see it the password entered is the same as the password
         ' in the options table.
@@ -38,7 +38,7 @@ Public Class frmProductionPassword
 
     End Sub
 
-    Private Sub frmConfirmPassword_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProductionPassword_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         GetOptions()
 
     End Sub

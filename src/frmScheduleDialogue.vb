@@ -26,7 +26,7 @@ Public Class frmScheduleDialogue
         Me.Close()
     End Sub
 
-    Private Sub frmConfirmation_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmScheduleDialogue_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         ' Closing from the title bar leaves None, or Cancel where the framework sets it before
         ' Closing; Abort marks it as no choice.

@@ -53,7 +53,7 @@ Partial Public Class radiomachineDataSet
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-        Public Property ooption() As String
+        Public Property _option() As String
             Get
                 Try
                     Return CType(Me(Me.tableoptions.optionColumn), String)
