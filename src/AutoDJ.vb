@@ -149,7 +149,6 @@ Public Class AutoDJ_Productions
 
             NewLength -= 1
         Next
-        AdvertiserSequence = New Short() {}
         AdvertiserSequence = TempArray
     End Sub
     ''' <summary>

@@ -8,7 +8,7 @@ Public Class MusicLog
     ''' </summary>
     Private TablesAlreadyAdded As Boolean
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntSearch.Click
-        Dim connectionstring, databaseName As String
+        Dim databaseName As String
         Dim oleConnection As OleDbConnection
         Dim myDataSet As DataSet
         Dim command As OleDbCommand

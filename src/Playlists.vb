@@ -133,7 +133,7 @@ Public Class Playlists
         ' Reloading re-sorts by start_time, so the new row may not end up last.
         ' UpdateCustomPlaylist then stores the current track list under the new number.
         BuildDataset()
-        UpdateCustomPlaylist((PlaylistNumber))
+        UpdateCustomPlaylist(PlaylistNumber)
     End Sub
 
     Public Sub PositionChanged(ByVal i As Integer)
@@ -323,7 +323,7 @@ Public Class Playlists
             End If
 
             'put the duration in the correct format
-            timestring = (CInt(dur \ 60)).ToString & ":" & ((CInt(dur Mod 60)).ToString.PadLeft(2, "0"c))
+            timestring = (dur \ 60).ToString & ":" & ((dur Mod 60).ToString.PadLeft(2, "0"c))
 
             'insert items to the listview
             Dim itemx As New ListViewItem(track)
@@ -542,7 +542,7 @@ Public Class Playlists
             End If
 
             'put the duration in the correct format
-            timestring = (CInt(dur \ 60)).ToString & ":" & ((CInt(dur Mod 60)).ToString.PadLeft(2, "0"c))
+            timestring = (dur \ 60).ToString & ":" & ((dur Mod 60).ToString.PadLeft(2, "0"c))
 
             'insert items to the listview
             Dim item As New ListViewItem(track)

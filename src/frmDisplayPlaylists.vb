@@ -25,16 +25,12 @@ Public Class frmDisplayPlaylists
     Public playlistIndex As Short
     Private Sub DisplayPlaylists_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cursor.Current = Cursors.WaitCursor
-        Dim strPlaylist As String
         Dim k As Integer
-        Dim newMenuArray(1000) As String
-        ' The array is replaced by the returned one, so the size of 1000 has no effect.
-        newMenuArray = playlists3.GetMenuItems
+        Dim newMenuArray As String() = playlists3.GetMenuItems
         Try
             For k = 0 To newMenuArray.Length - 1
                 If newMenuArray(k) <> "" Then
-                    strPlaylist = newMenuArray(k)
-                    lbPlaylists.Items.Add(strPlaylist)
+                    lbPlaylists.Items.Add(newMenuArray(k))
                 End If
             Next
         Catch exept As Exception
@@ -50,19 +46,17 @@ Public Class frmDisplayPlaylists
     End Sub
 
     Private Sub btnDisplayPlaylist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayPlaylist.Click
-        Dim newPlaylist As New Playlist
         If lbPlaylists.SelectedIndex > -1 Then
             playlistIndex = lbPlaylists.SelectedIndex
             ' Setting DialogResult on a modal form already closes it.
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            Dim b As Short = MsgBox("Please select a playlist to display", MsgBoxStyle.Information, "Radio Machine")
+            MsgBox("Please select a playlist to display", MsgBoxStyle.Information, "Radio Machine")
         End If
     End Sub
 
     Private Sub lbPlaylists_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbPlaylists.DoubleClick
-        Dim newPlaylist As New Playlist
         If lbPlaylists.SelectedIndex > -1 Then
             playlistIndex = lbPlaylists.SelectedIndex
             Me.DialogResult = DialogResult.OK

@@ -314,7 +314,7 @@ Partial Public Class frmMain
 
     Public Sub RefreshMusicDatabase()
 
-        Dim StringArray(100) As String
+        Dim StringArray() As String
         Dim a As Integer
         Dim WasAutoMode As Boolean = False
 
@@ -389,7 +389,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LVImmediatePlaylist_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LVImmediatePlaylist.KeyDown
-        If e.KeyCode.Equals((Keys.Delete)) Then
+        If e.KeyCode.Equals(Keys.Delete) Then
             RemoveTrackFromPlayingNext()
         End If
     End Sub
@@ -987,7 +987,7 @@ Partial Public Class frmMain
 
         Do
             If SearchIndex > lvMainList.Items.Count - 1 Then
-                MsgBox("Search word not found in " & lvMainList.Columns(SortColumn).Text.ToString, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+                MsgBox("Search word not found in " & lvMainList.Columns(SortColumn).Text, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
                 SearchIndex = 0
                 btnSearch.Text = "Search"
                 Exit Sub

@@ -232,10 +232,7 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
-                Dim strExceptionMessage As String
-
-                strExceptionMessage = ex.Message
-                MessageBox.Show(strExceptionMessage, _
+                MessageBox.Show(ex.Message, _
                 "Timer1")
             End Try
             System.Windows.Forms.Application.DoEvents()
@@ -260,7 +257,7 @@ Partial Public Class frmMain
 
                 ' TrackBar runs 0 to 1000. Value 500 on a 240 s track gives 240000 * 0.5 / 1000 =
                 ' 120, which is seconds, the unit currentPosition takes.
-                dblScrollPosition = CDbl(TrackBar1.Value / 1000)
+                dblScrollPosition = TrackBar1.Value / 1000
                 intMediaLength = CInt(MediaPlayer1.currentMedia.duration * 1000)
 
                 int_Seconds = CInt(intMediaLength * dblScrollPosition / 1000)
@@ -428,7 +425,6 @@ Partial Public Class frmMain
 
         Dim Track, Artist, Album, Genre, strYear, strTime, Path As String
         Dim intTime As Integer
-        Dim idx As Integer
         Dim Tracks As Integer
         Dim Alphalist As System.Windows.Forms.ListViewItem
         Dim arrPath() As String
@@ -515,14 +511,13 @@ Partial Public Class frmMain
                 ' Untagged tracks take the file name: "C:\Music\song.mp3" becomes "song". The
                 ' match is case sensitive, so ".MP3" stays.
                 If Track = "" Then
-                    arrPath = Nothing
                     arrPath = Path.Split(PathChar)
                     Track = arrPath(arrPath.Length - 1)
                     If Track.EndsWith(stringMP3) Then Track = Track.Substring(0, Track.Length - stringMP3.Length)
                     Artist = "[no tag]"
                 End If
                 ' Seconds to m:ss, e.g. 245 gives "4:05".
-                strTime = CStr(intTime \ 60) + ":" + CStr(intTime Mod 60 \ 1).PadLeft(2, "0"c)
+                strTime = CStr(intTime \ 60) + ":" + CStr(intTime Mod 60).PadLeft(2, "0"c)
 
                 'PlaceControls on spreadsheet in array
                 Alphalist = New System.Windows.Forms.ListViewItem(Track)

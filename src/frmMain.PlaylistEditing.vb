@@ -266,7 +266,7 @@ Partial Public Class frmMain
         If PlaylistChanged Then
             ' The start time is the picker's date at midnight plus the time picker's hour and
             ' minute; seconds are dropped, so 21:45:30 becomes 21:45.
-            If Playlists1.ValidateStartTimes(CDate(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute)), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
+            If Playlists1.ValidateStartTimes(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
                 Exit Sub
             End If
             If Playlists1.CheckPassword(lbPlaylists_PreviousIndex, AdminPW) Then
@@ -328,7 +328,7 @@ Partial Public Class frmMain
         ' harmlessly, because the index then equals lbPlaylists_PreviousIndex.
         If lbPlaylists.SelectedIndex > -1 AndAlso lbPlaylists.SelectedIndex <> lbPlaylists_PreviousIndex Then
             If PlaylistChanged Then
-                If Playlists1.ValidateStartTimes(CDate(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute)), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
+                If Playlists1.ValidateStartTimes(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
                     'undoes the above action on the custom playlist combobox
                     PlaylistChanged = False
                     ' A failed start time check keeps the previous playlist selected and the
@@ -350,7 +350,6 @@ Partial Public Class frmMain
             PlaylistChanged = False
             Cursor.Current = Cursors.Default
         End If
-        GC.KeepAlive(AdminPW)
     End Sub
 
     ''' <summary>
@@ -375,7 +374,7 @@ Partial Public Class frmMain
             'Append a new playlist or amend an existing one
             'If playlist start time is in the past, bring up warning and quit if cancelled
             ' A new playlist has no row yet, so no row is skipped in the clash check.
-            If Playlists1.ValidateStartTimes(CDate(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute)), chkAutoPlay.Checked, IIf(AddingPlaylistRow, -1, lbPlaylists_PreviousIndex)) = False Then
+            If Playlists1.ValidateStartTimes(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute), chkAutoPlay.Checked, IIf(AddingPlaylistRow, -1, lbPlaylists_PreviousIndex)) = False Then
                 Exit Sub
             End If
             If AddingPlaylistRow Then
@@ -454,7 +453,6 @@ Partial Public Class frmMain
 
         'Kick AutoDJ on only if its already in progress
         GetNextPlaylist()
-        GC.KeepAlive(AdminPW)
     End Sub
 
     Private Sub btnAllMusic_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllMusic.Click
@@ -501,7 +499,6 @@ Partial Public Class frmMain
             lbPlaylists.Refresh()
             Cursor.Current = Cursors.Default
         End If
-        GC.KeepAlive(AdminPW)
     End Sub
 
     Private Sub DatePicker_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DatePicker.TextChanged

@@ -182,9 +182,8 @@ Partial Public Class frmMain
 
                         'time
                         intMins = Time \ 60
-                        ' Mod is applied after the integer division 60 \ 1, so this is Time Mod
-                        ' 60. For example, Time = 245 gives 4 minutes and 5 seconds.
-                        intSecs = CInt(Time Mod 60 \ 1)
+                        ' For example, Time = 245 gives 4 minutes and 5 seconds.
+                        intSecs = Time Mod 60
                         ' Seconds are padded to two digits, so 4 and 5 display as "4:05".
                         ' TotalDuration parses this m:ss text back.
                         strTime = intMins & ":" & intSecs.ToString.PadLeft(2, CChar("0"))
@@ -274,7 +273,7 @@ Partial Public Class frmMain
 
         intSeconds = intMins * 60 + intSecs
 
-        Me.lblTotalTime.Text = "Duration " & intSeconds \ 3600 & ":" & ((intSeconds Mod 3600) \ 60).ToString.PadLeft(2, CChar("0")) & ":" & (intSeconds Mod 60 \ 1).ToString.PadLeft(2, CChar("0"))
+        Me.lblTotalTime.Text = "Duration " & intSeconds \ 3600 & ":" & ((intSeconds Mod 3600) \ 60).ToString.PadLeft(2, CChar("0")) & ":" & (intSeconds Mod 60).ToString.PadLeft(2, CChar("0"))
         If i = 1 Then
             Me.lblTrackCount.Text = "1 Track"
         Else
@@ -534,8 +533,8 @@ Partial Public Class frmMain
         intPositionInPlaylists1 = Playlists1.GetIndex(intPN)
 
 
-        ' Display 1 shows the chosen playlist in the main list. Display 2 opens it for editing.
-        If frm.Display = 1 Then
+        ' Display OK shows the chosen playlist in the main list. Display Cancel opens it for editing.
+        If frm.Display = DialogResult.OK Then
             Cursor.Current = Cursors.WaitCursor
             DisplayPlaylist = Playlists1.SelectPlaylist(intPositionInPlaylists1)
 
@@ -549,7 +548,7 @@ Partial Public Class frmMain
                 Playlists1 = Nothing
             End If
             Cursor.Current = Cursors.Default
-        ElseIf frm.Display = 2 Then
+        ElseIf frm.Display = DialogResult.Cancel Then
             If Not MakePlaylistMode Then
                 EditCustomPlaylist(intPositionInPlaylists1)
             Else
