@@ -56,7 +56,7 @@ Public Class AutoDJ_Productions
         Dim dsCommand As New System.Data.OleDb.OleDbDataAdapter() 'Opens the Specified Database as a Dataset
         dsCommand.SelectCommand = cmdSQLString
         Try
-            Connection.Open() 'Fills the DataSet
+            Connection.Open()
             ' The DataSet is cleared before Fill so that calling this again replaces the rows
             ' instead of adding them a second time.
             dsProductions.Clear()

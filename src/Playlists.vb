@@ -404,7 +404,7 @@ Public Class Playlists
                 MyRow = dsWork.Tables(0).NewRow
                 ' Column 6 holds the file name, which is the track key matched against
                 ' union_tracks.[FileName].
-                MyRow("Tracks") = frmMain1.lvCustomPlaylist.Items(index).SubItems(6).Text 'TrackID
+                MyRow("Tracks") = frmMain1.lvCustomPlaylist.Items(index).SubItems(6).Text
                 MyRow("Playlists") = i
                 dsWork.Tables(0).Rows.Add(MyRow)
             Next
@@ -619,7 +619,7 @@ Public Class Playlists
                 MsgBox(e.ToString)
             End Try
 
-            'remove this playlist from the shuffle table 
+            'remove this playlist's added files from tracks_1
             command3.CommandText = "DELETE * From tracks_1 WHERE [playlist] = " & CStr(PlaylistNumber)
 
             Try
@@ -778,8 +778,8 @@ Public Class Playlists
     Public Sub ResetPlaylistStartTime(ByVal PlayListNumber As Integer, ByVal NewStartTime As Date)
 
         Dim index As Integer
-        ' If the autoplay for that playlist is ON and the playlist "start time" has already elapsed
-        ' we need to reset its start time to the next week.
+        ' Sets the start time of the playlist with this number, such as to the next week once it
+        ' has started.
 
         If dsPlaylists.Tables(0).Rows.Count > 0 Then
 
@@ -806,8 +806,8 @@ Public Class Playlists
 
     Public Sub ResetAllPlaylistStartTimes()
 
-        ' If the autoplay for that playlist is ON and the playlist "start time" has already elapsed
-        ' we need to reset its start time to the next week.
+        ' If the playlist "start time" has already elapsed we need to reset its start time to the
+        ' next week.
 
         Dim NewStartTime As Date
         Dim TimeDiff As Integer
@@ -855,8 +855,7 @@ Public Class Playlists
 
         Dim index As Integer
 
-        ' If playlist is set to shuffle
-        ' we need to reset the shuffle to true
+        ' Sets the playlist's shuffle to true
 
         If dsPlaylists.Tables(0).Rows.Count > 0 Then
 

@@ -1012,9 +1012,9 @@ Partial Public Class frmMain
         lvMainList.Items(SearchIndex - 1).Focused = True
         lvMainList.Items(SearchIndex - 1).Selected = True
         lvMainList.Select()
-        lvMainList.EnsureVisible(SearchIndex - 1) 'ensure 0 so that it fills entire list with this letter
+        lvMainList.EnsureVisible(SearchIndex - 1) 'ensure 0 so that it fills entire list from the match
         If SearchIndex + 18 < lvMainList.Items.Count Then
-            lvMainList.EnsureVisible(SearchIndex + 18) 'ensure vis at end so that it fills entire list with this letter
+            lvMainList.EnsureVisible(SearchIndex + 18) 'ensure vis at end so that it fills entire list from the match
         Else
             lvMainList.EnsureVisible(lvMainList.Items.Count - 1)
         End If

@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     'Audio outputs
-    Dim WithEvents soundPlayer0 As DXPlayer 'the main music player
+    Dim WithEvents soundPlayer0 As DXPlayer
     Dim WithEvents soundPlayer1 As DXPlayer
     Dim WithEvents soundPlayer2 As DXPlayer
     Dim WithEvents soundPlayer3 As DXPlayer
@@ -45,7 +45,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub Play()
 
-        'This is a button.click procedure. The Radiomachine's players can also be started with 
+        'The Play button starts the Radiomachine's players. They can also be started with 
         'the space bar. These events call this procedure.
 
         If MediaPlayer1.playState <> WMPLib.WMPPlayState.wmppsPlaying Then
@@ -205,7 +205,7 @@ Partial Public Class frmMain
 
                     intduration = CInt(MediaPlayer1.currentMedia.duration)
                     ' Duration reads 0 until the media is open, and this guard also keeps the
-                    ' division above from dividing by zero.
+                    ' division below from dividing by zero.
                     If intduration > 0 Then
                         ' Position can run past duration at the end of a track; clamping keeps the
                         ' trackbar value at or below 1000.

@@ -84,7 +84,7 @@ Partial Public Class frmMain
             Dropped.Selected = True
             LVImmediatePlaylist.Refresh()
 
-            'Go straight to playing the first item.  This is because there's no other way of playing it.
+            'Cue the first item in the player, so that Play starts it.
             If Not (MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Or MediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused) Then
                 ' SubItems(6) holds the file path; in the marker row it holds "[DropTarget]"
                 ' instead.
@@ -329,7 +329,7 @@ Partial Public Class frmMain
         If lbPlaylists.SelectedIndex > -1 AndAlso lbPlaylists.SelectedIndex <> lbPlaylists_PreviousIndex Then
             If PlaylistChanged Then
                 If Playlists1.ValidateStartTimes(DateSerial(DatePicker.Value.Year, DatePicker.Value.Month, DatePicker.Value.Day).AddHours(TimePicker.Value.Hour).AddMinutes(TimePicker.Value.Minute), chkAutoPlay.Checked, lbPlaylists_PreviousIndex) = False Then
-                    'undoes the above action on the custom playlist combobox
+                    'undoes the above action on the custom playlist list box
                     PlaylistChanged = False
                     ' A failed start time check keeps the previous playlist selected and the
                     ' editor on that playlist.
@@ -451,7 +451,7 @@ Partial Public Class frmMain
 
         Cursor.Current = Cursors.Default
 
-        'Kick AutoDJ on only if its already in progress
+        'Reload the next auto-play playlist from the saved playlists
         GetNextPlaylist()
     End Sub
 

@@ -234,7 +234,7 @@ Partial Public Class frmMain
 
 #End Region
 
-#Region "fulfill request to process entire playlist"
+#Region "Playlist duration"
 
     ''' <summary>
     ''' This sums the m:ss durations in the Time column of the custom playlist, then updates the

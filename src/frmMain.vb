@@ -49,11 +49,7 @@ Partial Public Class frmMain
     Friend WithEvents LVImmediatePlaylist As System.Windows.Forms.ListView
     Friend WithEvents Artist As System.Windows.Forms.ColumnHeader
     Friend WithEvents Album As System.Windows.Forms.ColumnHeader
-    ''' <summary>
-    ''' Type is a reserved word in Visual Basic, so the field name must stay bracketed wherever it
-    ''' is referenced.
-    ''' </summary>
-    Friend WithEvents [Type] As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Type As System.Windows.Forms.ColumnHeader
     ''' <summary>
     ''' Inside this class the name Path means this column header, not System.IO.Path, even though
     ''' System.IO is imported. File path helpers must be written as System.IO.Path.

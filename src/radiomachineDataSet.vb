@@ -225,7 +225,8 @@ Partial Public Class radiomachineDataSet
             Set
                 ' Assigning a playlists row copies its key values into this row's foreign key
                 ' columns, and the parent must belong to the same data set or SetParentRow throws.
-                ' Assigning Nothing sets those columns to DBNull, which removes the link.
+                ' Assigning Nothing would set those columns to DBNull, which Playlists does not allow,
+                ' so it throws.
                 Me.SetParentRow(value, Me.Table.ParentRelations("playliststracks_playlists"))
             End Set
         End Property
@@ -778,8 +779,7 @@ Partial Public Class radiomachineDataSet
             Get
                 Try 
                     ' RecordYear is a String column in this table too, so any numeric use of it
-                    ' needs an explicit conversion. That conversion fails on text that is not a
-                    ' number.
+                    ' converts the text. That conversion fails on text that is not a number.
                     Return CType(Me(Me.tablePlaylists1.RecordYearColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'RecordYear' in table 'Playlists1' is DBNull.", e)
