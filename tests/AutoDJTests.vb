@@ -1,4 +1,4 @@
-' J9 Auto DJ: the queue kept full from the main list, ad breaks, failing files, scheduled playlists.
+' Auto DJ: the queue kept full from the main list, ad breaks, failing files, scheduled playlists.
 Public Class AutoDJTests
 
     ' Tracks rows for tagged MP3s of a second (title = name), and for missing files ("Bad...").

@@ -1,4 +1,4 @@
-' J2 Options, J3 Refresh Music Database, J16 Delete a file: the real windows on the real databases.
+' Options, Refresh Music Database, Delete a file: the real windows on the real databases.
 Public Class DatabaseJobsTests
 
     ''' <summary>Answers a FolderBrowserDialog: opens its tree down to folder, selects it and clicks OK.</summary>

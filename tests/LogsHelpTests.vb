@@ -1,4 +1,4 @@
-' J14 Music Log, J15 Commercial Log, J17 Help and About, J18 Close: the real main window and the
+' Music Log, Commercial Log, Help and About, Close: the real main window and the
 ' windows its menus open, on plays the player logs in radiomachineLog (Tracks_played).
 Public Class LogsHelpTests
 

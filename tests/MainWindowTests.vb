@@ -1,4 +1,4 @@
-' J4 Browse, J5 Playing Next, J6 Player, J7 Production buttons: the real main window.
+' Browse, Playing Next, Player, Production buttons: the real main window.
 Public Class MainWindowTests
 
     ' A tagged MP3 of this length, listed in Tracks.

@@ -1,4 +1,4 @@
-' J10-J13 Playlists: the editor, display, schedule and scheduled start, through the real main window.
+' Playlists: the editor, display, schedule and scheduled start, through the real main window.
 Public Class PlaylistTests
 
     ' Three library tracks, files made on disk; returns their paths.

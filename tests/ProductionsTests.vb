@@ -1,4 +1,4 @@
-' J8 Productions editor: File > Productions behind the admin password.
+' Productions editor: File > Productions behind the admin password.
 Public Class ProductionsTests
 
     Private Function Rows(ByVal column As String) As IEnumerable(Of String)

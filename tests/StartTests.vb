@@ -1,4 +1,4 @@
-' J1 Start: the real main window as My.Application joins it.
+' Start: the real main window as My.Application joins it.
 Public Class StartTests
 
     <Fact>
